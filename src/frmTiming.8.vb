@@ -11,6 +11,7 @@ Partial Public Class frmTiming
     Public Delegate Sub dgvPaintCurrCB(sText As String)
     Public Delegate Sub dgvPaintFinCB(sText As String)
     Public Delegate Sub dgvPaintStaCB(sText As String)
+    Public Delegate Sub NoArgCallback()
 
 #End Region
 
