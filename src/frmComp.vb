@@ -26,7 +26,7 @@ Public Class frmComp
         objDS = Database.getDS("tabCom", "")
         'Data-Adapter
         strSelect = "SELECT CompID, txtCode, txtRSC, numBIB, txtLstName, txtFstName, txtSex, datBirthDay, " _
-            & "txtClub, txtNat, txtArea, txtCla, txtCat, numPtsAct, numPtsRace, numPtsCup, txtInf1, txtINf2, " _
+            & "txtClub, txtNat, txtArea, txtCla, txtCat, numPtsAct, numPtsRace, numPtsCup, txtInf1, txtInf2, " _
             & "txtInf3, txtInf4, txtInf5, txtGDLstName, txtGDFstName, numFact FROM tabCom"
 
         objDA = Database.getDA1(strSelect, Conn)

@@ -122,8 +122,8 @@ Public Class frmRacInf
         'Sicherheitsabfrage
         If MessageBox.Show("Attention!" + vbCrLf + "If you change the discipline, then all runtimes, all points and all factor's will be erased." + vbCrLf + vbCrLf + "Do you really want to change the discipline?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             'Löschen ImpComp.xml
-            If System.IO.File.Exists(Application.StartupPath + "\DATA\ImpComp.xml") = True Then
-                System.IO.File.Delete(Application.StartupPath + "\DATA\ImpComp.xml")
+            If System.IO.File.Exists(Application.StartupPath + "\Data\ImpComp.xml") = True Then
+                System.IO.File.Delete(Application.StartupPath + "\Data\ImpComp.xml")
             End If
 
             'Abfragestring
@@ -210,8 +210,8 @@ Public Class frmRacInf
         'Sicherheitsabfrage
         If MessageBox.Show("Attention!" + vbCrLf + "If you extract run 1, then all points (active points, race points, Cup points) and also the penalty-calculation will be erased." + vbCrLf + vbCrLf + "Do you really want to change the discipline?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             'Löschen ImpComp.xml
-            If System.IO.File.Exists(Application.StartupPath + "\DATA\ImpComp.xml") = True Then
-                System.IO.File.Delete(Application.StartupPath + "\DATA\ImpComp.xml")
+            If System.IO.File.Exists(Application.StartupPath + "\Data\ImpComp.xml") = True Then
+                System.IO.File.Delete(Application.StartupPath + "\Data\ImpComp.xml")
             End If
 
             'Abfragestring

@@ -29,12 +29,12 @@ Public Class frmStart
 
         ' Import and penalty files belong to the previous race and are removed so they are not
         ' carried into the new one.
-        If System.IO.File.Exists(Application.StartupPath & "\DATA\ImpComp.xml") Then
-            System.IO.File.Delete(Application.StartupPath & "\DATA\ImpComp.xml")
+        If System.IO.File.Exists(Application.StartupPath & "\Data\ImpComp.xml") Then
+            System.IO.File.Delete(Application.StartupPath & "\Data\ImpComp.xml")
         End If
 
-        If System.IO.File.Exists(Application.StartupPath & "\DATA\PenaltyCalculation.xml") Then
-            System.IO.File.Delete(Application.StartupPath & "\DATA\PenaltyCalculation.xml")
+        If System.IO.File.Exists(Application.StartupPath & "\Data\PenaltyCalculation.xml") Then
+            System.IO.File.Delete(Application.StartupPath & "\Data\PenaltyCalculation.xml")
         End If
 
         Cursor = Cursors.WaitCursor
@@ -65,12 +65,12 @@ Public Class frmStart
             End If
         End If
 
-        If System.IO.File.Exists(Application.StartupPath & "\DATA\ImpComp.xml") Then
-            System.IO.File.Delete(Application.StartupPath & "\DATA\ImpComp.xml")
+        If System.IO.File.Exists(Application.StartupPath & "\Data\ImpComp.xml") Then
+            System.IO.File.Delete(Application.StartupPath & "\Data\ImpComp.xml")
         End If
 
-        If System.IO.File.Exists(Application.StartupPath & "\DATA\PenaltyCalculation.xml") Then
-            System.IO.File.Delete(Application.StartupPath & "\DATA\PenaltyCalculation.xml")
+        If System.IO.File.Exists(Application.StartupPath & "\Data\PenaltyCalculation.xml") Then
+            System.IO.File.Delete(Application.StartupPath & "\Data\PenaltyCalculation.xml")
         End If
 
         With New OpenFileDialog
