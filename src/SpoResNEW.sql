@@ -169,7 +169,8 @@ CREATE TABLE tabCom (CompID INTEGER PRIMARY KEY AUTOINCREMENT,
     txtT3T TEXT,
     txtT3D TEXT,
     numT3R INT,
-    txtStatusT TEXT);
+    txtStatusT TEXT,
+    txtStatusR TEXT);
 
 CREATE TABLE tabRns (RunID INTEGER PRIMARY KEY, txtRunName TEXT, txtCourseSetter TEXT, txtCourseSetterNat TEXT, txtStartTime TEXT, numGates INT);
 INSERT INTO tabRns (RunID, txtRunName) VALUES (1, '1st Run');

@@ -314,7 +314,7 @@ Public Class clsGeneral
             If dtg.Rows.Count - 1 = 0 Then
                 iSuchIndex = 0
             Else
-                iSuchIndex = dtg.CurrentRow.Index + 1
+                iSuchIndex = dtg.CurrentCellAddress.Y + 1
             End If
             If iSuchIndex > dtg.Rows.Count Then iSuchIndex = dtg.Rows.Count - 1
             If dtg.Rows.Count > 0 Then

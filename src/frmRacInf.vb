@@ -44,7 +44,7 @@ Public Class frmRacInf
         txtRacName2.DataBindings.Add("Text", bs, "txtRacName2")
         txtPlace.DataBindings.Add("Text", bs, "txtPlace")
         txtArea.DataBindings.Add("Text", bs, "txtArea")
-        dtpDate.DataBindings.Add("Text", bs, "datDate")
+        dtpDate.DataBindings.Add("Value", bs, "datDate")
         txtCodexL.DataBindings.Add("Text", bs, "txtCodexL")
         txtCodexM.DataBindings.Add("Text", bs, "txtCodexM")
         txtCOmpetitionCode.DataBindings.Add("Text", bs, "txtCompetitionCode")
