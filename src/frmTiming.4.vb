@@ -137,10 +137,22 @@ Partial Public Class frmTiming
     End Sub
 
 #Region "Timing"
+    ' Mono commits an edit before CellLeave and never marks the cell dirty, so CellBeginEdit keeps
+    ' the value the cell had, and CellLeave takes a changed value once.
+    Private Sub dgvCurrent_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles dgvCurrent.CellBeginEdit
+        sCurrentValue = dgvCurrent.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue.ToString
+    End Sub
+
+    Private Sub dgvFinished_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles dgvFinished.CellBeginEdit
+        sFinishedValue = dgvFinished.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue.ToString
+    End Sub
+
     Private Sub dgvCurrent_CellLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvCurrent.CellLeave
         ' CellLeave fires on every cell change, so only an edited cell is processed. EndEdit
         ' commits the typed text so Value holds it.
-        If dgvCurrent.IsCurrentCellDirty = False Then
+        Dim bEdited As Boolean = sCurrentValue IsNot Nothing AndAlso dgvCurrent.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue.ToString <> sCurrentValue
+        sCurrentValue = Nothing
+        If dgvCurrent.IsCurrentCellDirty = False And Not bEdited Then
             Return
         End If
         dgvCurrent.EndEdit()
@@ -171,8 +183,12 @@ Partial Public Class frmTiming
 
         ' The column name decides which time slot is written. Columns of other runs match no
         ' branch in CalcTiming, so only the save happens.
-        CalcTiming(rwEdit, sInpArt, sBIB, clK.NTS(sTime, 100), False)
-        SaveTiming()
+        ' Mono's grid is still moving its current cell when CellLeave returns, so the row may only
+        ' leave the view afterwards.
+        BeginInvoke(New NoArgCallback(Sub()
+                                          CalcTiming(rwEdit, sInpArt, sBIB, clK.NTS(sTime, 100), False)
+                                          SaveTiming()
+                                      End Sub))
     End Sub
 
     Private Sub dgvFinished_CellLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvFinished.CellLeave
@@ -182,7 +198,9 @@ Partial Public Class frmTiming
             Exit Sub
         End If
 
-        If dgvFinished.IsCurrentCellDirty = False Then
+        Dim bEdited As Boolean = sFinishedValue IsNot Nothing AndAlso dgvFinished.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue.ToString <> sFinishedValue
+        sFinishedValue = Nothing
+        If dgvFinished.IsCurrentCellDirty = False And Not bEdited Then
             Return
         End If
         dgvFinished.EndEdit()
@@ -210,8 +228,12 @@ Partial Public Class frmTiming
             sTime = String.Empty
         End If
 
-        CalcTiming(rwEdit, sInpArt, sBIB, clK.NTS(sTime, 100), False)
-        SaveTiming()
+        ' Mono's grid is still moving its current cell when CellLeave returns, so the row may only
+        ' leave the view afterwards.
+        BeginInvoke(New NoArgCallback(Sub()
+                                          CalcTiming(rwEdit, sInpArt, sBIB, clK.NTS(sTime, 100), False)
+                                          SaveTiming()
+                                      End Sub))
     End Sub
 
     ''' <summary>
