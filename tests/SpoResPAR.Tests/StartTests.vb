@@ -4,12 +4,13 @@ Imports SpoResPAR
 Public Class StartTests
     <Fact>
     Public Sub MainWindowOpensWithTheStartScreen()
-        File.Delete(WorkingCopy)
-        Dim main As frmMain = MainForm()
-        main.ShowWindow(frmMain.enumWindows.Start)
+        If File.Exists(WorkingCopy) Then File.Delete(WorkingCopy)
+        MainForm().pnlMain.Enabled = False
 
-        Dim start As frmStart = Child(Of frmStart)()
-        Assert.Equal(File.ReadAllText(Path.Combine(Windows.Forms.Application.StartupPath, "History.txt")), start.txtHistory.Text)
-        Assert.False(main.pnlMain.Enabled)
+        Dim start As frmStart = Open(Of frmStart)(frmMain.enumWindows.Start)
+
+        Assert.Equal(File.ReadAllText(Path.Combine(ProgramFolder, "History.txt")), start.txtHistory.Text)
+        Assert.StartsWith("Version: ", start.lblVersion.Text)
+        Assert.False(MainForm().pnlMain.Enabled)
     End Sub
 End Class

@@ -1,0 +1,91 @@
+Imports System.IO
+Imports SpoResPAR
+
+Public Class RaceFileTests
+    <Fact>
+    Public Sub CreateMakesTheWorkingCopyAndOpensTheNavigation()
+        CreateRace()
+
+        Assert.True(File.Exists(WorkingCopy))
+        Assert.True(MainForm().pnlMain.Enabled)
+        Assert.EndsWith("NEW RACE", MainForm().Text)
+        Assert.Equal(1, Settings().intRun)
+    End Sub
+
+    <Fact>
+    Public Sub SaveCopiesTheRaceIntoItsFolder()
+        CreateRace()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "SpoResPAR-save")
+        Directory.CreateDirectory(folder)
+        File.Delete(Path.Combine(folder, "Lenk.accdb"))
+        Settings().strDataPath = folder
+        Settings().strFileName = "Lenk.accdb"
+
+        Open(Of frmStart)(frmMain.enumWindows.Start).mnuSave.PerformClick()
+
+        Assert.True(File.Exists(Path.Combine(folder, "Lenk.accdb")))
+        Assert.True(Settings().blnRaceSaved)
+        Assert.Equal("Lenk.accdb", Database.getSysPara("strFileName"))
+    End Sub
+
+    <Fact>
+    Public Sub RaceInformationIsKeptWhenTheScreenCloses()
+        CreateRace()
+        Dim info As frmRacInf = Open(Of frmRacInf)(frmMain.enumWindows.RacInf)
+        Assert.True(info.cboDisc.Enabled)
+        info.txtRacName1.Text = "Para Cup"
+        CloseScreen()
+
+        Assert.Equal("Para Cup", Sql("SELECT txtRacName1 FROM tabRac").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub DisciplineLocksOnceCompetitorsExist()
+        CreateRace()
+        AddCompetitor(1, "MEIER", "W", "LW2", "2ST", 0.9)
+
+        Dim info As frmRacInf = Open(Of frmRacInf)(frmMain.enumWindows.RacInf)
+
+        Assert.False(info.cboDisc.Enabled)
+        Assert.True(info.btnChangeDisc.Visible)
+        CloseScreen()
+    End Sub
+
+    <Fact>
+    Public Sub CompetitorsAddedInTheGridAreSavedOnClose()
+        CreateRace()
+        Dim comp As frmComp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
+        Dim table As DataTable = CType(CType(comp.dgvComp.DataSource, BindingSource).DataSource, DataSet).Tables("tabCom")
+        table.Rows.Add(Nothing, "1001", "ASWGS", Nothing, "HUBER", "Lena", "W")
+        CloseScreen()
+
+        Assert.Equal("HUBER", Sql("SELECT txtLstName FROM tabCom").Rows(0)(0))
+        Assert.True(File.Exists(Path.Combine(ProgramFolder, "Data", "Competitors.xml")))
+    End Sub
+
+    <Fact>
+    Public Sub DrawGivesEveryCompetitorABibAndAStartNumber()
+        CreateRace()
+        For i As Integer = 1 To 4
+            AddCompetitor(0, "C" & i, "W", "LW2", "2ST", 0.9, i * 10)
+        Next
+        Execute("UPDATE tabCom SET numBIB = NULL, numR1N = NULL")
+
+        Open(Of frmBIBs)(frmMain.enumWindows.BIBs).btnDraw.PerformClick()
+        CloseScreen()
+
+        Dim bibs As DataTable = Sql("SELECT numBIB, numR1N, txtStatus1 FROM tabCom ORDER BY numBIB")
+        Assert.Equal({1, 2, 3, 4}, bibs.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("numBIB"))).ToArray())
+        Assert.All(bibs.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(r("numBIB"), r("numR1N")))
+    End Sub
+
+    <Fact>
+    Public Sub DoSqlTellsTheRowsChanged()
+        CreateRace()
+        AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)
+        AddCompetitor(2, "B", "M", "LW2", "2ST", 0.9)
+
+        Assert.Equal("2 Dataset(s) saved!", Database.DoSQL(Database.getConn(), "UPDATE tabCom SET txtNat = 'AUT'"))
+        Assert.Equal("A Test", Sql("SELECT [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE numBIB = 1").Rows(0)(0))
+    End Sub
+End Class
