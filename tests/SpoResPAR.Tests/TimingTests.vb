@@ -1,0 +1,128 @@
+Imports System.IO
+Imports SpoResPAR
+
+Public Class TimingTests
+    <Fact>
+    Public Sub TimeTextsReadAsSeconds()
+        Assert.Equal(36001.23, clsConvertTime.TTN("10:00:01.23", 100), 6)
+        Assert.Equal(62.34, clsConvertTime.TTN("00:01:02.34", 100), 6)
+        Assert.Equal(0.0, clsConvertTime.TTN("", 100))
+        Assert.Equal(0.0, clsConvertTime.TTN("BLANC Marie", 100))
+    End Sub
+
+    <Fact>
+    Public Sub TypedTimesTakeTheFormTheReadingTakes()
+        For Each typed As String In {"62.34", "1:02.34", "1.02.34", "1:02,34"}
+            Assert.Equal(62.34, clsConvertTime.TTN(clsConvertTime.NTS(typed, 100), 100), 6)
+        Next
+        Assert.Equal("", clsConvertTime.NTS("", 100))
+    End Sub
+
+    <Fact>
+    Public Sub SecondsShowAsTheGridsShowThem()
+        Assert.Equal("00.00", clsConvertTime.TTS(0, 100, False))
+        Assert.Equal("01.20", clsConvertTime.TTS(1.2, 100, False))
+        Assert.Equal("1:02.50", clsConvertTime.TTS(62.5, 100, False))
+        Assert.Equal("1:00:01.23", clsConvertTime.TTS(3601.23, 100, False))
+    End Sub
+
+    <Fact>
+    Public Sub FactoredTimeIsCutNotRounded()
+        Assert.Equal(50.63, clsConvertTime.TmF(62.34, 0.8123, 100, 2), 6)
+        Assert.Equal(54.0, clsConvertTime.TmF(60, 0.9, 100, 2), 6)
+    End Sub
+
+    <Fact>
+    Public Sub TypedRunTimesRankWithinGenderAndCategory()
+        CreateRace()
+        AddCompetitor(1, "A", "W", "LW2", "2ST", 1.0)
+        AddCompetitor(2, "B", "W", "LW4", "2ST", 0.9)
+        AddCompetitor(3, "C", "W", "B2", "1VI", 0.8)
+        Dim timing As frmTiming = Open(Of frmTiming)(frmMain.enumWindows.Timing)
+        For bib As Integer = 1 To 3
+            Dim row As DataGridViewRow = timing.dgvStartlist.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("numBIB").Value) = bib)
+            Raise(timing, "dgvStartlist_CellDoubleClick", timing.dgvStartlist, New DataGridViewCellEventArgs(row.Cells("txtStatus1").ColumnIndex, row.Index))
+            timing.tsmiSTART.PerformClick()
+            timing.cmsTiming.Close()
+            Pump()
+        Next
+        Assert.Equal(3, CType(timing.dgvCurrent.DataSource, DataView).Count)
+
+        TypeRunTime(timing, 1, "1:02.34")
+        TypeRunTime(timing, 2, "1:00,00")
+        TypeRunTime(timing, 3, "62.34")
+        Assert.Equal(0, CType(timing.dgvCurrent.DataSource, DataView).Count)
+        CloseScreen()
+
+        Dim a As DataRow = Competitor(1), b As DataRow = Competitor(2), c As DataRow = Competitor(3)
+        Assert.Equal({"OK1", "OK1", "OK1"}, {a("txtStatus1"), b("txtStatus1"), c("txtStatus1")})
+        Assert.Equal(62.34, a("numR1FT"))
+        Assert.Equal(54.0, b("numR1FT"))
+        Assert.Equal(60.0, b("numR1FTr"))
+        Assert.Equal(49.87, c("numR1FT"))
+        Assert.Equal({2, 1, 1}, {a("numR1R"), b("numR1R"), c("numR1R")})
+        Assert.Equal("08.34", a("txtR1D"))
+        Assert.Equal("1:02.34", a("txtT1T"))
+    End Sub
+
+    Private Sub TypeRunTime(timing As frmTiming, bib As Integer, time As String)
+        Dim row As DataGridViewRow = timing.dgvCurrent.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("numBIB").Value) = bib)
+        timing.dgvCurrent.CurrentCell = row.Cells("txtR1FT")
+        timing.dgvCurrent.BeginEdit(True)
+        timing.dgvCurrent.EditingControl.Text = time
+        timing.dgvCurrent.CurrentCell = row.Cells("Name")
+        Pump(Function() Not timing.dgvCurrent.Rows.Cast(Of DataGridViewRow).Any(Function(r) CInt(r.Cells("numBIB").Value) = bib))
+    End Sub
+
+    <Fact>
+    Public Sub TimyLinesStartAndFinishTheCompetitor()
+        CreateRace()
+        AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)
+        AddCompetitor(2, "B", "W", "LW4", "2ST", 0.9)
+        Settings().strTuC0 = "START"
+        Settings().strTuC1 = "FIN"
+        Dim device As String = Path.GetTempFileName()
+        Environment.SetEnvironmentVariable("TIMY_USB", device)
+        Dim timing As frmTiming = Open(Of frmTiming)(frmMain.enumWindows.Timing)
+        Raise(timing, "lblUSB_DoubleClick", timing.lblUSB, EventArgs.Empty)
+
+        File.AppendAllText(device, "n0002" & vbCrLf)
+        Pump(Function() timing.BibLabel.Text = "2")
+        File.AppendAllText(device, " 0001 C0  10:00:00.0000 00" & vbCrLf & " 0001 RT  00:01:02.3400 00" & vbCrLf & " 0009 RT  00:01:00.0000 00" & vbCrLf)
+        Pump(Function() MainForm().lblStatusInfo.Text.Contains("BIB 9"))
+
+        Raise(timing, "lblUSB_DoubleClick", timing.lblUSB, EventArgs.Empty)
+        Environment.SetEnvironmentVariable("TIMY_USB", Nothing)
+        Assert.Equal("B Test", timing.lblName.Text)
+        Assert.Equal("[RT]: BIB 9 not on start 1 run", MainForm().lblStatusInfo.Text)
+        CloseScreen()
+        Assert.Equal("OK1", Competitor(1)("txtStatus1"))
+        Assert.Equal("10:00:00.00", Competitor(1)("txtR1SToD"))
+        Assert.Equal(56.1, Competitor(1)("numR1FT"))
+    End Sub
+
+    <Fact>
+    Public Sub SerialLinesReachTheirDeviceOnceWhole()
+        CreateRace()
+        AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)
+        AddCompetitor(3, "C", "W", "B2", "1VI", 1.0)
+        Settings().strT1C0 = "START"
+        Settings().strT1C1 = "FIN"
+        Dim timing As frmTiming = Open(Of frmTiming)(frmMain.enumWindows.Timing)
+
+        Settings().strDeviceTiming1 = "ALGE TDC 800x"
+        Dim alge As Byte() = Text.Encoding.ASCII.GetBytes(" 0001 C0  10:00:00.0000 00" & vbCr)
+        Raise(timing, "BytesReceived1", CObj(alge.Take(12).ToArray()))
+        Assert.Equal("PRE1", CType(timing.dgvStartlist.DataSource, DataView).Table.Select("numBIB = 1")(0)("txtStatus1"))
+        Raise(timing, "BytesReceived1", CObj(alge.Skip(12).ToArray()))
+
+        Settings().strDeviceTiming1 = "Microgate REI2"
+        Raise(timing, "BytesReceived1", CObj(Text.Encoding.ASCII.GetBytes("xAAAAAAAAAAAA00003BBBBBBBBB000010000000" & vbCr)))
+        Raise(timing, "BytesReceived1", CObj(Text.Encoding.ASCII.GetBytes("xAAAAAAAAAAAA00003BBBBBBBBB255100010234" & vbCr)))
+        CloseScreen()
+
+        Assert.Equal("START1", Competitor(1)("txtStatus1"))
+        Assert.Equal("OK1", Competitor(3)("txtStatus1"))
+        Assert.Equal(62.34, Competitor(3)("numR1FT"))
+    End Sub
+End Class
