@@ -1,0 +1,63 @@
+Imports System.IO
+Imports SpoResPAR
+
+Public Class DataTests
+    <Fact>
+    Public Sub ImportTakesFactorCategoryAndGuideFromTheLists()
+        CreateRace()
+        Dim list As New DataTable("Import")
+        For Each column As String In {"IPC-Code", "Last-Name", "First-Name", "NPC", "Gender", "Birthday", "Class", "Points", "Event", "Guide", "License"}
+            list.Columns.Add(column, GetType(String))
+        Next
+        list.Rows.Add("1003", "BLANC", "Marie", "FRA", "W", "01.01.1998", "B2", "30,5", "GS", "2001")
+        list.Rows.Add("2001", "ROUX", "Paul", "FRA", "M", "01.01.1990", "", Nothing, "", "")
+        list.WriteXml(Path.Combine(ProgramFolder, "Data", "ImpComp.xml"), XmlWriteMode.WriteSchema)
+        Dim comp As frmComp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
+
+        comp.dgvImport.Rows(0).Selected = True
+        Raise(comp, "btnImp_Click", comp, EventArgs.Empty)
+        CloseScreen()
+
+        Dim row As DataRow = Sql("SELECT * FROM tabCom").Rows(0)
+        Assert.Equal("B2", row("txtCla"))
+        Assert.Equal("1VI", row("txtCat"))
+        Assert.Equal(0.947, row("numFact"))
+        Assert.Equal(30.5, row("numPtsAct"))
+        Assert.Equal("ROUX", row("txtGDLstName"))
+        Assert.Equal("ASWGS", row("txtRSC"))
+    End Sub
+
+    <Fact>
+    Public Sub CupPointsFollowTheSchemeByRank()
+        CreateRace()
+        For bib As Integer = 1 To 4
+            AddCompetitor(bib, "C" & bib, "W", "LW2", "2ST", 1.0)
+        Next
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', txtStatusT = 'OK1', numT1T = 60 + numBIB, numT1R = numBIB")
+        Dim calc As frmCalculation = Open(Of frmCalculation)(frmMain.enumWindows.Calculation)
+        calc.chkMaxPercent.Checked = False
+        calc.tbcCalculation.SelectedTab = calc.tbcCalculation.TabPages.Cast(Of TabPage).First(Function(p) p.Contains(calc.btnCupPointsCalculation))
+
+        calc.btnCupPointsCalculation.PerformClick()
+        CloseScreen()
+
+        Assert.Equal({100.0, 80.0, 60.0, 50.0}, Sql("SELECT numPtsCup FROM tabCom ORDER BY numBIB").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub RacePointsFollowTheFastestTime()
+        CreateRace()
+        AddCompetitor(1, "A", "W", "LW2", "2ST", 1.0)
+        AddCompetitor(2, "B", "W", "LW2", "2ST", 1.0)
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', txtStatusT = 'OK1', numT1T = ?, numT1R = numBIB WHERE numBIB = 1", 60.0)
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', txtStatusT = 'OK1', numT1T = ?, numT1R = numBIB WHERE numBIB = 2", 63.0)
+        Dim calc As frmCalculation = Open(Of frmCalculation)(frmMain.enumWindows.Calculation)
+        calc.txtFValue.Text = "1010"
+
+        calc.btnRacePointsCalculation.PerformClick()
+        CloseScreen()
+
+        Assert.Equal(0.0, Competitor(1)("numPtsRace"))
+        Assert.Equal(50.5, Competitor(2)("numPtsRace"))
+    End Sub
+End Class
