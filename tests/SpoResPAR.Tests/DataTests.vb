@@ -60,4 +60,26 @@ Public Class DataTests
         Assert.Equal(0.0, Competitor(1)("numPtsRace"))
         Assert.Equal(50.5, Competitor(2)("numPtsRace"))
     End Sub
+
+    <Fact>
+    Public Sub PenaltyComesFromTheBestFinishersAndStarters()
+        CreateRace()
+        For bib As Integer = 1 To 6
+            AddCompetitor(bib, "C" & bib, "W", "LW2", "2ST", 1.0, bib * 10)
+        Next
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', txtStatusT = 'OK1', numT1T = 60 + numBIB, numT1R = numBIB, numPtsRace = 5 * (numBIB - 1), numPCR = numBIB, txtCode = 1000 + numBIB")
+        File.Delete(Path.Combine(ProgramFolder, "Data", "PenaltyCalculationW.xml"))
+        Settings().blnPenCalcW = False
+        Dim calc As frmCalculation = Open(Of frmCalculation)(frmMain.enumWindows.Calculation)
+        calc.tbcCalculation.SelectedTab = calc.tbcCalculation.TabPages.Cast(Of TabPage).First(Function(p) p.Contains(calc.btnPenaltyCalculation))
+        calc.txtPenaltyMax.Text = "200"
+        calc.txtPointsMax.Text = "999"
+
+        calc.btnPenaltyCalculation.PerformClick()
+
+        Assert.True(Settings().blnPenCalcW)
+        Assert.True(File.Exists(Path.Combine(ProgramFolder, "Data", "PenaltyCalculationW.xml")))
+        Assert.Equal(Format(Settings().dblPenApplW, "0.00"), calc.txtPenaltyApplied.Text)
+        CloseScreen()
+    End Sub
 End Class
