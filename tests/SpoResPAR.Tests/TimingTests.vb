@@ -38,9 +38,9 @@ Public Class TimingTests
         AddCompetitor(1, "A", "W", "LW2", "2ST", 1.0)
         AddCompetitor(2, "B", "W", "LW4", "2ST", 0.9)
         AddCompetitor(3, "C", "W", "B2", "1VI", 0.8)
+        Settings().intIntermediate = 1
         Dim timing As frmTiming = Open(Of frmTiming)(frmMain.enumWindows.Timing)
-        For bib As Integer = 1 To 3
-            Dim row As DataGridViewRow = timing.dgvStartlist.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("numBIB").Value) = bib)
+        For Each row As DataGridViewRow In timing.dgvStartlist.Rows.Cast(Of DataGridViewRow).ToList()
             Raise(timing, "dgvStartlist_CellDoubleClick", timing.dgvStartlist, New DataGridViewCellEventArgs(row.Cells("txtStatus1").ColumnIndex, row.Index))
             timing.tsmiSTART.PerformClick()
             timing.cmsTiming.Close()
@@ -48,9 +48,10 @@ Public Class TimingTests
         Next
         Assert.Equal(3, CType(timing.dgvCurrent.DataSource, DataView).Count)
 
-        TypeRunTime(timing, 1, "1:02.34")
-        TypeRunTime(timing, 2, "1:00,00")
-        TypeRunTime(timing, 3, "62.34")
+        TypeTime(timing, 3, "txtR1I1T", "30.00")
+        TypeTime(timing, 1, "txtR1FT", "1:02.34")
+        TypeTime(timing, 2, "txtR1FT", "1:00,00")
+        TypeTime(timing, 3, "txtR1FT", "62.34")
         Assert.Equal(0, CType(timing.dgvCurrent.DataSource, DataView).Count)
         CloseScreen()
 
@@ -63,15 +64,18 @@ Public Class TimingTests
         Assert.Equal({2, 1, 1}, {a("numR1R"), b("numR1R"), c("numR1R")})
         Assert.Equal("08.34", a("txtR1D"))
         Assert.Equal("1:02.34", a("txtT1T"))
+        Assert.Equal(24.0, c("numR1I1T"))
+        Assert.Equal("MAN", c("txtR1I1ToD"))
     End Sub
 
-    Private Sub TypeRunTime(timing As frmTiming, bib As Integer, time As String)
+    Private Sub TypeTime(timing As frmTiming, bib As Integer, column As String, time As String)
         Dim row As DataGridViewRow = timing.dgvCurrent.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("numBIB").Value) = bib)
-        timing.dgvCurrent.CurrentCell = row.Cells("txtR1FT")
+        Dim data As DataRow = CType(timing.dgvCurrent.DataSource, DataView).Table.Select("numBIB = " & bib)(0)
+        timing.dgvCurrent.CurrentCell = row.Cells(column)
         timing.dgvCurrent.BeginEdit(True)
         timing.dgvCurrent.EditingControl.Text = time
         timing.dgvCurrent.CurrentCell = row.Cells("Name")
-        Pump(Function() Not timing.dgvCurrent.Rows.Cast(Of DataGridViewRow).Any(Function(r) CInt(r.Cells("numBIB").Value) = bib))
+        Pump(Function() Not IsDBNull(data("num" & column.Substring(3))))
     End Sub
 
     <Fact>
