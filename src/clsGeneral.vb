@@ -90,6 +90,8 @@ Public Class clsGeneral
         My.Settings.dblPenMax = CDbl(dr(0).Item(1))
         dr = dt.Select("SysParaID = 'dblPenMin'", Nothing, DataViewRowState.CurrentRows)
         My.Settings.dblPenMin = CDbl(dr(0).Item(1))
+        dr = dt.Select("SysParaID = 'dblPtsMax'", Nothing, DataViewRowState.CurrentRows)
+        My.Settings.dblPtsMax = CDbl(dr(0).Item(1))
         dr = dt.Select("SysParaID = 'dblPtsRaceM'", Nothing, DataViewRowState.CurrentRows)
         My.Settings.dblPtsRaceM = CDbl(dr(0).Item(1))
         dr = dt.Select("SysParaID = 'dblPtsRaceW'", Nothing, DataViewRowState.CurrentRows)

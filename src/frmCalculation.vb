@@ -1255,28 +1255,28 @@ Public Class frmCalculation
 
     Private Sub txtFValue_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFValue.Leave
         ' The F-value is stored as a whole number, the same way CalcRacePts reads it. An empty or
-        ' non-numeric box fails here in CInt.
-        My.Settings.dblFValue = CInt(txtFValue.Text)
+        ' non-numeric box leaves the setting as it is, so the button's own check answers.
+        If IsNumeric(txtFValue.Text) Then My.Settings.dblFValue = CInt(txtFValue.Text)
     End Sub
 
     Private Sub txtPenaltyMin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPenaltyMin.Leave
-        My.Settings.dblPenMin = txtPenaltyMin.Text
+        If IsNumeric(txtPenaltyMin.Text) Then My.Settings.dblPenMin = txtPenaltyMin.Text
     End Sub
 
     Private Sub txtPenaltyMax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPenaltyMax.Leave
-        My.Settings.dblPenMax = txtPenaltyMax.Text
+        If IsNumeric(txtPenaltyMax.Text) Then My.Settings.dblPenMax = txtPenaltyMax.Text
     End Sub
 
     Private Sub txtAdder_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAdder.Leave
-        My.Settings.dblAdder = txtAdder.Text
+        If IsNumeric(txtAdder.Text) Then My.Settings.dblAdder = txtAdder.Text
     End Sub
 
     Private Sub txtZValue_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtZValue.Leave
-        My.Settings.dblZValue = txtZValue.Text
+        If IsNumeric(txtZValue.Text) Then My.Settings.dblZValue = txtZValue.Text
     End Sub
 
     Private Sub txtPointsMax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPointsMax.Leave
-        My.Settings.dblPtsMax = txtPointsMax.Text
+        If IsNumeric(txtPointsMax.Text) Then My.Settings.dblPtsMax = txtPointsMax.Text
     End Sub
 
     Private Sub chkMaxPercent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMaxPercent.CheckedChanged

@@ -94,8 +94,9 @@ Public Class frmExport
                     Else
                         .WriteElementString("time", objRead2.Item("txtT" & intRun & "T"))
                     End If
-                    If Nz(objRead2.Item("numPtsRace"), "") = Nothing Then
+                    If objRead2.Item("numPtsRace") Is DBNull.Value Then
                         .WriteElementString("rp", "")
+                        dblRunRes = 0
                     Else
                         dblRunRes = objRead2.Item("numPtsRace")
                         ' Forces a dot as decimal separator under cultures that use a comma. For

@@ -17,9 +17,9 @@ Public Class frmMain
                 ' pnlMain is disabled at design time, so only a restored race unlocks navigation
                 ' here.
                 pnlMain.Enabled = True
+                clsGeneral.LoadSysPara()
                 ' A restored race counts as unsaved until it is saved again.
                 My.Settings.blnRaceSaved = False
-                clsGeneral.LoadSysPara()
                 clsGeneral.MainStatusInfo("Race restored")
                 Me.Text = Application.ProductName & " - " & Application.ProductVersion & " - " & My.Settings.strFileName
             Else : File.Delete(Application.StartupPath & "\SpoRes.accdb")

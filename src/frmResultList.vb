@@ -17,7 +17,7 @@ Public Class frmResultList
     Private Sub LabelEngine_AutoDefineNewPage(sender As Object, e As combit.ListLabel22.AutoDefineNewPageEventArgs) Handles LabelEngine.AutoDefineNewPage
         LabelEngine.Variables.Add("SpoRes.Discipline", My.Settings.strDisc)
         LabelEngine.Variables.Add("SpoRes.PreparedRun2", My.Settings.blnRun2)
-        LabelEngine.Variables.Add("SpoRes.PreparedRun3", My.Settings.blnRun2)
+        LabelEngine.Variables.Add("SpoRes.PreparedRun3", My.Settings.blnRun3)
 
         LabelEngine.Variables.Add("SpoRes.TopBorder", My.Settings.intTopBorder)
         LabelEngine.Variables.Add("SpoRes.TopLogoHeight", My.Settings.intTopLogoHeight)

@@ -60,6 +60,7 @@ Public Class frmStart
         If System.IO.File.Exists(Application.StartupPath & "\SpoRes.accdb") Then
             If MessageBox.Show("There is a race-file still open." & vbCrLf & "Do you want to close this race without save the datas?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 System.IO.File.Delete(Application.StartupPath & "\SpoRes.accdb")
+                ParentForm.Controls.Item("pnlMain").Enabled = False
             Else
                 Exit Sub
             End If
@@ -175,10 +176,10 @@ Public Class frmStart
                 clsGeneral.SaveSysPara()
                 System.IO.File.Copy(Application.StartupPath & "\SpoRes.accdb", strPath & "\" & strFile, True)
                 clsGeneral.MainStatusInfo("Race '" & strFile & "' saved!")
+                My.Settings.blnRaceSaved = True
             End If
         End With
         ParentForm.Text = Application.ProductName & " - " & Application.ProductVersion & " - " & My.Settings.strFileName
-        My.Settings.blnRaceSaved = True
         Cursor = Cursors.Default
     End Sub
 

@@ -211,71 +211,94 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
+    ''' <summary>
+    ''' The result is read into memory when the reader is opened and SQLite's reader is closed at
+    ''' once, so a reader the program leaves open holds no lock on the race file, as with Access.
+    ''' </summary>
     Public Class OleDbDataReader
         Inherits DbDataReader
 
-        Private ReadOnly _inner As SqliteDataReader
+        Private ReadOnly _schema As DataTable
+        Private ReadOnly _names As New List(Of String), _types As New List(Of Type), _typeNames As New List(Of String)
+        Private ReadOnly _rows As New List(Of Object())
+        Private ReadOnly _recordsAffected As Integer
+        Private _row As Integer = -1
+        Private _closed As Boolean
 
         Friend Sub New(inner As SqliteDataReader)
-            _inner = inner
+            Using inner
+                If inner.FieldCount > 0 Then _schema = inner.GetSchemaTable()
+                For i As Integer = 0 To inner.FieldCount - 1
+                    _names.Add(inner.GetName(i))
+                    _types.Add(inner.GetFieldType(i))
+                    _typeNames.Add(inner.GetDataTypeName(i))
+                Next
+                While inner.Read()
+                    Dim values(inner.FieldCount - 1) As Object
+                    inner.GetValues(values)
+                    _rows.Add(values)
+                End While
+            End Using
+            _recordsAffected = inner.RecordsAffected
         End Sub
 
         Public Overrides ReadOnly Property Depth As Integer
             Get
-                Return _inner.Depth
+                Return 0
             End Get
         End Property
 
         Public Overrides ReadOnly Property FieldCount As Integer
             Get
-                Return _inner.FieldCount
+                Return _names.Count
             End Get
         End Property
 
         Public Overrides ReadOnly Property HasRows As Boolean
             Get
-                Return _inner.HasRows
+                Return _rows.Count > 0
             End Get
         End Property
 
         Public Overrides ReadOnly Property IsClosed As Boolean
             Get
-                Return _inner.IsClosed
+                Return _closed
             End Get
         End Property
 
         Public Overrides ReadOnly Property RecordsAffected As Integer
             Get
-                Return _inner.RecordsAffected
+                Return _recordsAffected
             End Get
         End Property
 
         Default Public Overrides ReadOnly Property Item(ordinal As Integer) As Object
             Get
-                Return _inner(ordinal)
+                Return GetValue(ordinal)
             End Get
         End Property
 
         Default Public Overrides ReadOnly Property Item(name As String) As Object
             Get
-                Return _inner(name)
+                Return GetValue(GetOrdinal(name))
             End Get
         End Property
 
         Public Overrides Sub Close()
-            _inner.Close()
+            _closed = True
         End Sub
 
         Public Overrides Function Read() As Boolean
-            Return _inner.Read()
+            _row += 1
+            Return _row < _rows.Count
         End Function
 
         Public Overrides Function NextResult() As Boolean
-            Return _inner.NextResult()
+            Return False
         End Function
 
         Public Overrides Function GetSchemaTable() As DataTable
-            Return _inner.GetSchemaTable()
+            Return _schema
         End Function
 
         Public Overrides Function GetEnumerator() As IEnumerator
@@ -283,87 +306,98 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetName(ordinal As Integer) As String
-            Return _inner.GetName(ordinal)
+            Return _names(ordinal)
         End Function
 
         Public Overrides Function GetOrdinal(name As String) As Integer
-            Return _inner.GetOrdinal(name)
+            Dim ordinal As Integer = _names.FindIndex(Function(n) String.Equals(n, name, StringComparison.OrdinalIgnoreCase))
+            If ordinal < 0 Then Throw New IndexOutOfRangeException(name)
+            Return ordinal
         End Function
 
         Public Overrides Function GetDataTypeName(ordinal As Integer) As String
-            Return _inner.GetDataTypeName(ordinal)
+            Return _typeNames(ordinal)
         End Function
 
         Public Overrides Function GetFieldType(ordinal As Integer) As Type
-            Return _inner.GetFieldType(ordinal)
+            Return _types(ordinal)
         End Function
 
         Public Overrides Function GetValue(ordinal As Integer) As Object
-            Return _inner.GetValue(ordinal)
+            Return _rows(_row)(ordinal)
         End Function
 
         Public Overrides Function GetValues(values() As Object) As Integer
-            Return _inner.GetValues(values)
+            Dim count As Integer = Math.Min(values.Length, FieldCount)
+            Array.Copy(_rows(_row), values, count)
+            Return count
         End Function
 
         Public Overrides Function IsDBNull(ordinal As Integer) As Boolean
-            Return _inner.IsDBNull(ordinal)
+            Return GetValue(ordinal) Is DBNull.Value
         End Function
 
         Public Overrides Function GetBoolean(ordinal As Integer) As Boolean
-            Return _inner.GetBoolean(ordinal)
+            Return Convert.ToBoolean(GetValue(ordinal))
         End Function
 
         Public Overrides Function GetByte(ordinal As Integer) As Byte
-            Return _inner.GetByte(ordinal)
+            Return Convert.ToByte(GetValue(ordinal))
         End Function
 
         Public Overrides Function GetBytes(ordinal As Integer, dataOffset As Long, buffer() As Byte, bufferOffset As Integer, length As Integer) As Long
-            Return _inner.GetBytes(ordinal, dataOffset, buffer, bufferOffset, length)
+            Return CopyPart(CType(GetValue(ordinal), Byte()), dataOffset, buffer, bufferOffset, length)
         End Function
 
         Public Overrides Function GetChar(ordinal As Integer) As Char
-            Return _inner.GetChar(ordinal)
+            Return Convert.ToChar(GetValue(ordinal))
         End Function
 
         Public Overrides Function GetChars(ordinal As Integer, dataOffset As Long, buffer() As Char, bufferOffset As Integer, length As Integer) As Long
-            Return _inner.GetChars(ordinal, dataOffset, buffer, bufferOffset, length)
+            Return CopyPart(GetString(ordinal).ToCharArray(), dataOffset, buffer, bufferOffset, length)
+        End Function
+
+        Private Shared Function CopyPart(Of T)(data() As T, dataOffset As Long, buffer() As T, bufferOffset As Integer, length As Integer) As Long
+            If buffer Is Nothing Then Return data.Length
+            Dim count As Integer = CInt(Math.Max(0, Math.Min(length, data.Length - dataOffset)))
+            Array.Copy(data, dataOffset, buffer, bufferOffset, count)
+            Return count
         End Function
 
         Public Overrides Function GetDateTime(ordinal As Integer) As Date
-            Return _inner.GetDateTime(ordinal)
+            Return Convert.ToDateTime(GetValue(ordinal))
         End Function
 
         Public Overrides Function GetDecimal(ordinal As Integer) As Decimal
-            Return _inner.GetDecimal(ordinal)
+            Return Convert.ToDecimal(GetValue(ordinal))
         End Function
 
         Public Overrides Function GetDouble(ordinal As Integer) As Double
-            Return _inner.GetDouble(ordinal)
+            Return Convert.ToDouble(GetValue(ordinal))
         End Function
 
         Public Overrides Function GetFloat(ordinal As Integer) As Single
-            Return _inner.GetFloat(ordinal)
+            Return Convert.ToSingle(GetValue(ordinal))
         End Function
 
         Public Overrides Function GetGuid(ordinal As Integer) As Guid
-            Return _inner.GetGuid(ordinal)
+            Return CType(GetValue(ordinal), Guid)
         End Function
 
         Public Overrides Function GetInt16(ordinal As Integer) As Short
-            Return _inner.GetInt16(ordinal)
+            Return Convert.ToInt16(GetValue(ordinal))
         End Function
 
         Public Overrides Function GetInt32(ordinal As Integer) As Integer
-            Return _inner.GetInt32(ordinal)
+            Return Convert.ToInt32(GetValue(ordinal))
         End Function
 
         Public Overrides Function GetInt64(ordinal As Integer) As Long
-            Return _inner.GetInt64(ordinal)
+            Return Convert.ToInt64(GetValue(ordinal))
         End Function
 
         Public Overrides Function GetString(ordinal As Integer) As String
-            Return _inner.GetString(ordinal)
+            Return Convert.ToString(GetValue(ordinal))
         End Function
     End Class
 

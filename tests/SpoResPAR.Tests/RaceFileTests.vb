@@ -88,4 +88,28 @@ Public Class RaceFileTests
         Assert.Equal("2 Dataset(s) saved!", Database.DoSQL(Database.getConn(), "UPDATE tabCom SET txtNat = 'AUT'"))
         Assert.Equal("A Test", Sql("SELECT [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE numBIB = 1").Rows(0)(0))
     End Sub
+
+    <Fact>
+    Public Sub AReaderLeftOpenDoesNotLockTheRaceFile()
+        CreateRace()
+        ' As Export leaves its reader and connection open when the competition code is missing.
+        Database.getRD("SELECT * FROM tabRac", Database.getConn(), True)
+        Dim info As frmRacInf = Open(Of frmRacInf)(frmMain.enumWindows.RacInf)
+        info.txtRacName1.Text = "Para Cup"
+        CloseScreen()
+
+        Assert.Equal("Para Cup", Sql("SELECT txtRacName1 FROM tabRac").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub MaximalPointsAreReadBackFromTheRaceFile()
+        CreateRace()
+        Settings().dblPtsMax = 120
+        clsGeneral.SaveSysPara()
+        Settings().dblPtsMax = 0
+
+        clsGeneral.LoadSysPara()
+
+        Assert.Equal(120.0, Settings().dblPtsMax)
+    End Sub
 End Class
