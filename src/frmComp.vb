@@ -137,6 +137,7 @@ Public Class frmComp
 
         ' EndEdit commits a cell still being edited, so that Update sees the change.
         objBS.EndEdit()  'break editing
+        DropEmptyRows()
         'Set up the dataset from the bindingsource
         objDS = objBS.DataSource
         'Get all rows from the datatable
@@ -150,6 +151,16 @@ Public Class frmComp
 
         'Anzahl aktualisierte Datensätze im MainForm-Statusbereich anzeigen
         frmMain.lblStatusInfo.Text = iSaved & " Dataset(s) saved!"
+    End Sub
+
+    ''' <summary>
+    ''' Mono's grid begins a data row each time its current cell enters the new row, also when
+    ''' nothing is typed there; the rows left empty are dropped before the competitors are saved.
+    ''' </summary>
+    Private Sub DropEmptyRows()
+        For Each objRow As DataRow In objDS.Tables("tabCom").Select("", "", DataViewRowState.Added)
+            If objRow.ItemArray.All(Function(v) v Is DBNull.Value) Then objRow.Delete()
+        Next
     End Sub
 
     Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
@@ -189,6 +200,8 @@ Public Class frmComp
         objDT3 = objDS3.Tables(0)
         objDV3 = New DataView(objDT3)
 
+        ' Without its new row, Mono's grid does not begin a row there while competitors are added.
+        dgvComp.AllowUserToAddRows = False
         For Each objDgvRow In dgvImport.SelectedRows
             ' A row is added only when SearchGridValue returns False for its IPC-Code, so
             ' selecting a competitor again does not insert a second row.
@@ -236,6 +249,7 @@ Public Class frmComp
             ' The counter is refreshed for every selected row, including skipped duplicates.
             txtImp.Text = iImp
         Next
+        dgvComp.AllowUserToAddRows = True
         txtSearch.Text = txtSearch.Text
         txtSearch.Select()
     End Sub
@@ -257,12 +271,16 @@ Public Class frmComp
         If e.KeyCode = Keys.Delete Then
             Try
                 If dgvComp.SelectedRows.Count > 0 Then
-                    For Each objRow In dgvComp.SelectedRows
-                        ' Removing a bound grid row marks its data row deleted, and the next
-                        ' Update sends the DELETE.
-                        dgvComp.Rows.Remove(objRow)
+                    ' Deleting the selected competitors' data rows removes their grid rows, and the
+                    ' next Update sends the DELETE. (Mono's grid leaves the data row when its grid
+                    ' row is removed, and begins a new row where the current cell moves to.)
+                    Dim objViews As List(Of DataRowView) = dgvComp.SelectedRows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CType(r.DataBoundItem, DataRowView)).ToList
+                    dgvComp.CurrentCell = Nothing
+                    For Each objView As DataRowView In objViews
+                        objView.Row.Delete()
                     Next
                 End If
+                DropEmptyRows()
                 frmMain.lblStatusInfo.Text = objDA.Update(objDS.Tables("tabCom")) & " Dataset(s) deleted"
                 objDS.Tables("tabCom").AcceptChanges()
             Catch

@@ -5,13 +5,8 @@ Public Class DataTests
     <Fact>
     Public Sub ImportTakesFactorCategoryAndGuideFromTheLists()
         CreateRace()
-        Dim list As New DataTable("Import")
-        For Each column As String In {"IPC-Code", "Last-Name", "First-Name", "NPC", "Gender", "Birthday", "Class", "Points", "Event", "Guide", "License"}
-            list.Columns.Add(column, GetType(String))
-        Next
-        list.Rows.Add("1003", "BLANC", "Marie", "FRA", "W", "01.01.1998", "B2", "30,5", "GS", "2001")
-        list.Rows.Add("2001", "ROUX", "Paul", "FRA", "M", "01.01.1990", "", Nothing, "", "")
-        list.WriteXml(Path.Combine(ProgramFolder, "Data", "ImpComp.xml"), XmlWriteMode.WriteSchema)
+        WriteImportList({"1003", "BLANC", "Marie", "FRA", "W", "01.01.1998", "B2", "30,5", "GS", "2001"},
+                        {"2001", "ROUX", "Paul", "FRA", "M", "01.01.1990", "", Nothing, "", ""})
         Dim comp As frmComp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
 
         comp.dgvImport.Rows(0).Selected = True
@@ -25,6 +20,29 @@ Public Class DataTests
         Assert.Equal(30.5, row("numPtsAct"))
         Assert.Equal("ROUX", row("txtGDLstName"))
         Assert.Equal("ASWGS", row("txtRSC"))
+    End Sub
+
+    <Fact>
+    Public Sub ImportedCompetitorsAllShowAndDeleteRemovesTheSelectedOne()
+        CreateRace()
+        AddCompetitor(1, "OLD", "W", "LW2", "2ST", 0.9)
+        WriteImportList({"1001", "MEIER", "Anna", "SUI", "W", "01.01.1998", "LW2", "30,5", "GSW", ""},
+                        {"1002", "HUBER", "Lena", "AUT", "W", "02.02.1999", "B2", "40", "GSW", ""},
+                        {"1004", "ROSSI", "Marco", "ITA", "M", "04.04.1997", "LW4", "20", "GSM", ""},
+                        {"1005", "SMITH", "John", "USA", "M", "05.05.1996", "LW2", "25", "GSM", ""})
+        Dim comp As frmComp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
+        For Each row As DataGridViewRow In comp.dgvImport.Rows
+            row.Selected = True
+        Next
+
+        Raise(comp, "btnImp_Click", comp, EventArgs.Empty)
+        Dim shown As String() = comp.dgvComp.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("txtLstName").Value)).ToArray()
+        Assert.Equal({"HUBER", "MEIER", "OLD", "ROSSI", "SMITH"}, shown.OrderBy(Function(n) n))
+        comp.dgvComp.Rows.Cast(Of DataGridViewRow).Single(Function(r) "OLD".Equals(r.Cells("txtLstName").Value)).Selected = True
+        Raise(comp, "dgvComp_KeyDown", comp.dgvComp, New KeyEventArgs(Keys.Delete))
+        CloseScreen()
+
+        Assert.Equal({"HUBER", "MEIER", "ROSSI", "SMITH"}, Sql("SELECT txtLstName FROM tabCom ORDER BY txtLstName").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
     End Sub
 
     <Fact>

@@ -50,6 +50,18 @@ Friend Module RaceOffice
                 bib, bib, lastName, sex, cla, cat, factor, points)
     End Sub
 
+    ''' <summary>The IPC import list as Import leaves it in Data\ImpComp.xml, an athlete a row.</summary>
+    Public Sub WriteImportList(ParamArray athletes()() As String)
+        Dim list As New DataTable("Import")
+        For Each column As String In {"IPC-Code", "Last-Name", "First-Name", "NPC", "Gender", "Birthday", "Class", "Points", "Event", "Guide", "License"}
+            list.Columns.Add(column, GetType(String))
+        Next
+        For Each athlete As String() In athletes
+            list.Rows.Add(athlete)
+        Next
+        list.WriteXml(Path.Combine(ProgramFolder, "Data", "ImpComp.xml"), XmlWriteMode.WriteSchema)
+    End Sub
+
     ''' <summary>A statement on the working copy, its values bound to the "?" in order.</summary>
     Public Function Execute(statement As String, ParamArray values() As Object) As Integer
         Dim cmd As Object = Database.getConn().CreateCommand()
