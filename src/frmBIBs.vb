@@ -464,6 +464,14 @@ Public Class frmBIBs
         ' drawn one.
         dgvBIBs.Rows(iRow).Cells("numR1N").Value = dgvBIBs.CurrentCell.Value()
         dgvBIBs.Rows(iRow).Cells("txtStatus1").Value = "PRE1"
+        ' The row takes its new place in the BIB order once the grid has moved on; Mono's grid
+        ' fails when its rows move while it is moving its current cell.
+        bs.RaiseListChangedEvents = False
+        BeginInvoke(New MethodInvoker(Sub()
+                                          bs.EndEdit()
+                                          bs.RaiseListChangedEvents = True
+                                          bs.ResetBindings(False)
+                                      End Sub))
 
     End Sub
 
@@ -477,6 +485,9 @@ Public Class frmBIBs
         sColName = dgvBIBs.Columns(e.ColumnIndex).HeaderText
 
         iRow = dgvBIBs.CurrentRow.Index
+        ' As in .NET, the row keeps a committed value to itself until its edit ends (CellEndEdit),
+        ' so that the sort does not move it while Mono's grid still has its edit box open.
+        CType(dgvBIBs.Rows(e.RowIndex).DataBoundItem, DataRowView).BeginEdit()
 
         Select Case sColName
 
@@ -536,6 +547,8 @@ Public Class frmBIBs
 
         ' The selected competitor is found by CompID. Once the BIB is set, that competitor leaves
         ' the name list, because the list shows only rows without a BIB.
+        ' Mono's bound combo can show a name without selecting it; the name shown is the one meant.
+        If cboName.SelectedValue Is Nothing Then cboName.SelectedIndex = cboName.FindStringExact(cboName.Text)
         dr = dt.Select("CompID = " & cboName.SelectedValue)
         dr(0).Item("numBIB") = txtBIB.Text
         dr(0).Item("txtStatus1") = "PRE1"

@@ -80,6 +80,23 @@ Public Class RaceFileTests
     End Sub
 
     <Fact>
+    Public Sub ManualEntryGivesTheBibToTheNameShown()
+        CreateRace()
+        For bib As Integer = 1 To 3
+            AddCompetitor(bib, "C" & bib, "W", "LW2", "2ST", 0.9)
+        Next
+        Dim bibs As frmBIBs = Open(Of frmBIBs)(frmMain.enumWindows.BIBs)
+        bibs.btnDelete.PerformClick()
+        bibs.txtBIB.Text = "7"
+        Dim shown As String = bibs.cboName.Text
+
+        bibs.btnOK.PerformClick()
+        CloseScreen()
+
+        Assert.Equal(7, Sql("SELECT numBIB FROM tabCom WHERE txtLstName & ' Test' = '" & shown & "'").Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub DoSqlTellsTheRowsChanged()
         CreateRace()
         AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)
