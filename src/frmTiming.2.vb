@@ -32,6 +32,9 @@ Partial Public Class frmTiming
             ' read loop ends without rearming. After any other error iCount stays 0, an empty
             ' array goes on and reading restarts.
             iCount = spPort1.BaseStream.EndRead(Result)
+        Catch exTO As TimeoutException
+            ' Mono's serial stream throws when nothing came within ReadTimeout, where .NET
+            ' ends the read with 0 bytes.
         Catch ex As IO.IOException
             Exit Sub
         Catch IOex As InvalidOperationException
@@ -63,6 +66,7 @@ Partial Public Class frmTiming
             ' Same as port 1: a closed port ends the loop, and any other error passes an empty
             ' array and rearms the read.
             iCount = spPort2.BaseStream.EndRead(Result)
+        Catch exTO As TimeoutException
         Catch ex As IO.IOException
             Exit Sub
         Catch IOex As InvalidOperationException

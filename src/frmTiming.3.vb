@@ -61,6 +61,9 @@ Partial Public Class frmTiming
 
         'FinComCategoryFilterTbl
         dtFinCategoryFilter = setFinCategoryFilterTbl()
+        ' Mono keeps the docked lblFinished above the filter, which the designer adds before it.
+        lblFinCategoryFilter.BringToFront()
+        cboFinCategoryFilter.BringToFront()
         With cboFinCategoryFilter
             .DataSource = dtFinCategoryFilter
             ' The value column holds two things read at the _finishedView filter. The first three

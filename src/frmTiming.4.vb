@@ -144,6 +144,9 @@ Partial Public Class frmTiming
     End Sub
 
     Private Sub dgvFinished_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles dgvFinished.CellBeginEdit
+        ' A click opens no edit box on the status, which is edited from the keyboard: Mono's edit
+        ' box would take the second click, so a double-click never opened the status menu.
+        If Control.MouseButtons <> MouseButtons.None And dgvFinished.Columns(e.ColumnIndex).Name = "txtStatus" & iRuns Then e.Cancel = True : Return
         sFinishedValue = dgvFinished.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue.ToString
     End Sub
 

@@ -265,7 +265,7 @@ Partial Public Class frmTiming
         For Each CRow As DataRow In _dataSet.Tables("tabCom").Rows
             ' Like "PRE*" matches every row whose status for this run starts with PRE. Each match
             ' gets the same three changes as tsmiSTART.
-            If CRow("txtStatus" & iRuns) Like "PRE*" Then
+            If CRow("txtStatus" & iRuns).ToString Like "PRE*" Then
                 CRow("txtStatusT") = "START" & iRuns
                 CRow("txtStatus" & iRuns) = "START" & iRuns
                 CRow("txtR" & iRuns & "SToD") = "MAN"
@@ -278,7 +278,7 @@ Partial Public Class frmTiming
     Private Sub mnuPreDns_Click(sender As Object, e As EventArgs) Handles mnuPreDns.Click
         For Each CRow As DataRow In _dataSet.Tables("tabCom").Rows
             ' Sets the same statuses and sort codes as tsmiDNS, but times are not cleared.
-            If CRow("txtStatus" & iRuns) Like "PRE*" Then
+            If CRow("txtStatus" & iRuns).ToString Like "PRE*" Then
                 Select Case iRuns 'status run & total
                     Case 1
                         CRow("txtStatusT") = "DNS1"
@@ -311,7 +311,7 @@ Partial Public Class frmTiming
         For Each CRow As DataRow In _dataSet.Tables("tabCom").Rows
             ' Only rows whose status for this run starts with START change. Times, diffs and ranks
             ' are left as they are, and no recalculation is done.
-            If CRow("txtStatus" & iRuns) Like "START*" Then
+            If CRow("txtStatus" & iRuns).ToString Like "START*" Then
                 Select Case iRuns 'status run & total
                     Case 1
                         CRow("txtStatusT") = "DNF1"

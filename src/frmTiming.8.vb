@@ -26,7 +26,7 @@ Partial Public Class frmTiming
         For Each dr As DataRow In tabTiming.Rows
             ' For run 2 this tests txtStatus2 against "*2*", so any status containing the run
             ' number is reset. numR{n}N is only cleared from run 2 on.
-            If dr("txtStatus" & iRuns) Like "*" & iRuns & "*" Then
+            If dr("txtStatus" & iRuns).ToString Like "*" & iRuns & "*" Then
                 'Dr löschen
                 If iRuns > 1 Then dr("numR" & iRuns & "N") = DBNull.Value
                 dr("txtR" & iRuns & "SToD") = ""

@@ -79,6 +79,25 @@ Public Class TimingTests
     End Sub
 
     <Fact>
+    Public Sub RunMenusPassOverCompetitorsWithoutBib()
+        CreateRace()
+        AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)
+        AddCompetitor(2, "NOBIB", "W", "LW2", "2ST", 0.9)
+        Execute("UPDATE tabCom SET numBIB = NULL, numR1N = NULL, txtStatus1 = NULL WHERE numBIB = 2")
+        Dim timing As frmTiming = Open(Of frmTiming)(frmMain.enumWindows.Timing)
+        Dim table As DataTable = CType(timing.dgvStartlist.DataSource, DataView).Table
+
+        timing.mnuPreStart.PerformClick()
+        timing.mnuStartDnf.PerformClick()
+        Assert.Equal("DNF1", table.Select("numBIB = 1")(0)("txtStatus1"))
+        timing.mnuDelRun.PerformClick()
+        CloseScreen()
+
+        Assert.Equal("PRE1", Competitor(1)("txtStatus1"))
+        Assert.Equal(DBNull.Value, Sql("SELECT txtStatus1 FROM tabCom WHERE txtLstName = 'NOBIB'").Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub TimyLinesStartAndFinishTheCompetitor()
         CreateRace()
         AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)
