@@ -346,7 +346,8 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetBytes(ordinal As Integer, dataOffset As Long, buffer() As Byte, bufferOffset As Integer, length As Integer) As Long
-            Return CopyPart(CType(GetValue(ordinal), Byte()), dataOffset, buffer, bufferOffset, length)
+            ' The program reads no field in parts.
+            Throw New NotSupportedException()
         End Function
 
         Public Overrides Function GetChar(ordinal As Integer) As Char
@@ -354,14 +355,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetChars(ordinal As Integer, dataOffset As Long, buffer() As Char, bufferOffset As Integer, length As Integer) As Long
-            Return CopyPart(GetString(ordinal).ToCharArray(), dataOffset, buffer, bufferOffset, length)
-        End Function
-
-        Private Shared Function CopyPart(Of T)(data() As T, dataOffset As Long, buffer() As T, bufferOffset As Integer, length As Integer) As Long
-            If buffer Is Nothing Then Return data.Length
-            Dim count As Integer = CInt(Math.Max(0, Math.Min(length, data.Length - dataOffset)))
-            Array.Copy(data, dataOffset, buffer, bufferOffset, count)
-            Return count
+            Throw New NotSupportedException()
         End Function
 
         Public Overrides Function GetDateTime(ordinal As Integer) As Date
