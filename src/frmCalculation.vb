@@ -1243,11 +1243,12 @@ Public Class frmCalculation
                             My.Settings.strPenaltyMaxW = False
                         End If
 
-                        clsGeneral.SaveSysPara()
-
                     End If
                 End If
             End If
+            ' Every branch stores what it applied, since the export reads the penalty from the race
+            ' file.
+            clsGeneral.SaveSysPara()
         End If
 
     End Sub

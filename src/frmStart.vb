@@ -130,11 +130,11 @@ Public Class frmStart
                         System.IO.File.Copy(Application.StartupPath & "\SpoRes.accdb", strPath & "\" & strFile, True)
 
                         clsGeneral.MainStatusInfo("Race '" & strFile & "' saved!")
+                        My.Settings.blnRaceSaved = True
                     End If
                     Cursor = Cursors.Default
                 End With
                 ParentForm.Text = Application.ProductName & " - " & Application.ProductVersion & " - " & My.Settings.strFileName
-                My.Settings.blnRaceSaved = True
             Else
                 ' Only the folder is checked; the file inside it is created or overwritten.
                 If System.IO.Directory.Exists(My.Settings.strDataPath) Then
