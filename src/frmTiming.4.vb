@@ -147,6 +147,9 @@ Partial Public Class frmTiming
         ' A click opens no edit box on the status, which is edited from the keyboard: Mono's edit
         ' box would take the second click, so a double-click never opened the status menu.
         If Control.MouseButtons <> MouseButtons.None And dgvFinished.Columns(e.ColumnIndex).Name = "txtStatus" & iRuns Then e.Cancel = True : Return
+        ' Mono writes a typed value straight into the row, and a status can take it out of the view
+        ' while the grid still ends its edit; inside the row's edit it waits for CellLeave.
+        If dgvFinished.Columns(e.ColumnIndex).Name = "txtStatus" & iRuns Then CType(dgvFinished.Rows(e.RowIndex).DataBoundItem, DataRowView).BeginEdit()
         sFinishedValue = dgvFinished.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue.ToString
     End Sub
 
@@ -230,10 +233,15 @@ Partial Public Class frmTiming
         Else
             sTime = String.Empty
         End If
+        ' Mono ends the row's edit when its current row changes, so the typed value is taken back
+        ' here and written (a status too, which CalcTiming does not take) once the grid has moved.
+        Dim oTyped As Object = dgvFinished.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+        rwEdit(0).CancelEdit()
 
         ' Mono's grid is still moving its current cell when CellLeave returns, so the row may only
         ' leave the view afterwards.
         BeginInvoke(New NoArgCallback(Sub()
+                                          If sInpArt = "txtStatus" & iRuns Then dgvFinished.CurrentCell = Nothing : rwEdit(0)(sInpArt) = oTyped
                                           CalcTiming(rwEdit, sInpArt, sBIB, clK.NTS(sTime, 100), False)
                                           SaveTiming()
                                       End Sub))

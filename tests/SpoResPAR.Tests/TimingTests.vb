@@ -98,6 +98,27 @@ Public Class TimingTests
     End Sub
 
     <Fact>
+    Public Sub StatusTypedInTheFinishedGridIsSavedAndLeavesIt()
+        CreateRace()
+        AddCompetitor(1, "A", "W", "B2", "1VI", 1.0)
+        AddCompetitor(2, "B", "W", "B2", "1VI", 1.0)
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1'")
+        Dim timing As frmTiming = Open(Of frmTiming)(frmMain.enumWindows.Timing)
+        Dim row As DataGridViewRow = timing.dgvFinished.Rows(0)
+        Dim bib As Integer = row.Cells("numBIB").Value
+
+        timing.dgvFinished.CurrentCell = row.Cells("txtStatus1")
+        timing.dgvFinished.BeginEdit(True)
+        timing.dgvFinished.EditingControl.Text = "DNF1"
+        timing.dgvFinished.CurrentCell = row.Cells("txtStatusR")
+        Pump(Function() timing.dgvFinished.Rows.Count = 1)
+        CloseScreen()
+
+        Assert.Equal("DNF1", Competitor(bib)("txtStatus1"))
+        Assert.Equal("OK1", Competitor(3 - bib)("txtStatus1"))
+    End Sub
+
+    <Fact>
     Public Sub TimyLinesStartAndFinishTheCompetitor()
         CreateRace()
         AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)
