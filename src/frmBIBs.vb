@@ -290,6 +290,10 @@ Public Class frmBIBs
 
         'Update DB
         daBIB.Update(dtBIB)
+        ' Mono's combo keeps showing a name that has just got its BIB; like .NET's, it shows the
+        ' name at its list's position again.
+        cboName.Text = Nothing
+        cboName.SelectedIndex = BindingContext(cboName.DataSource).Position
 
     End Sub
 

@@ -97,6 +97,28 @@ Public Class RaceFileTests
     End Sub
 
     <Fact>
+    Public Sub ManualEntryAfterADrawGivesTheBibToANameStillWithout()
+        CreateRace()
+        AddCompetitor(0, "ZULU", "W", "LW2", "2ST", 0.9, 10)
+        AddCompetitor(0, "MIKE", "M", "LW2", "2ST", 0.9, 10)
+        AddCompetitor(0, "ALPHA", "W", "LW2", "2ST", 0.9, 20)
+        Execute("UPDATE tabCom SET numBIB = NULL, numR1N = NULL")
+        Dim bibs As frmBIBs = Open(Of frmBIBs)(frmMain.enumWindows.BIBs)
+        bibs.rbtDrawMnl.Checked = True
+        bibs.txtLimit.Text = "1"
+        bibs.txtFstBIB.Text = "10"
+        bibs.btnDraw.PerformClick()
+        bibs.txtBIB.Text = "1"
+
+        Assert.Equal("MIKE Test", bibs.cboName.Text)
+        bibs.btnOK.PerformClick()
+        CloseScreen()
+
+        Assert.Equal(1, Competitor(1)("numR1N"))
+        Assert.Equal("MIKE", Competitor(1)("txtLstName"))
+    End Sub
+
+    <Fact>
     Public Sub DoSqlTellsTheRowsChanged()
         CreateRace()
         AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)
