@@ -6,7 +6,7 @@ Imports System.IO
 ''' and writes all changes back when it closes.
 ''' </summary>
 Public Class frmComp
-    Dim objBS As BindingSource
+    Dim WithEvents objBS As BindingSource
     Dim objDA As OleDbDataAdapter
     Dim objDS As DataSet
     Dim dvImp As DataView
@@ -137,6 +137,8 @@ Public Class frmComp
 
         ' EndEdit commits a cell still being edited, so that Update sees the change.
         objBS.EndEdit()  'break editing
+        ' Without its new row, Mono's grid begins no other row while the empty ones are dropped.
+        dgvComp.AllowUserToAddRows = False
         DropEmptyRows()
         'Set up the dataset from the bindingsource
         objDS = objBS.DataSource
@@ -251,7 +253,7 @@ Public Class frmComp
         Next
         dgvComp.AllowUserToAddRows = True
         txtSearch.Text = txtSearch.Text
-        txtSearch.Select()
+        txtSearch.Focus()
     End Sub
 
     Private Sub dgvImport_Click(sender As Object, e As EventArgs) Handles dgvImport.Click
@@ -294,6 +296,23 @@ Public Class frmComp
             Catch
             End Try
         Next
+    End Sub
+
+    Private Sub dgvComp_MouseDown(sender As Object, e As MouseEventArgs) Handles dgvComp.MouseDown
+        ' A second click into the new row opens an edit box before a key press has ended the row's
+        ' edit, and ending that edit box then fails inside Mono's grid; so the click ends it first.
+        If Not dgvComp.IsCurrentCellInEditMode Then objBS.EndEdit()
+    End Sub
+
+    Private Sub objBS_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles objBS.ListChanged
+        ' Mono's grid begins a competitor whenever its current cell enters the new row. The data
+        ' view announces that row again once it is committed, and Mono's grid, unlike .NET's, then
+        ' shows a copy with no competitor behind it; so it is committed at once, unannounced.
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(objBS(e.NewIndex), DataRowView).IsNew Then
+            objBS.RaiseListChangedEvents = False
+            CType(objBS(e.NewIndex), DataRowView).EndEdit()
+            objBS.RaiseListChangedEvents = True
+        End If
     End Sub
 
     Private Sub dgvComp_Paint(sender As Object, e As PaintEventArgs) Handles dgvComp.Paint

@@ -46,6 +46,25 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub CompetitorsTypedAfterASecondClickIntoTheNewRowAreSaved()
+        CreateRace()
+        AddCompetitor(1, "OLD", "W", "LW2", "2ST", 0.9)
+        Dim comp As frmComp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
+        Dim grid As DataGridView = comp.dgvComp
+        For Each name As String In {"KELLER", "MOSER"}
+            ' A first click into the new row, then a second one that opens the edit box.
+            grid.CurrentCell = grid("txtLstName", grid.NewRowIndex)
+            Raise(comp, "dgvComp_MouseDown", grid, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = name
+            Raise(grid, "ProcessDialogKey", Keys.Enter)
+        Next
+        CloseScreen()
+
+        Assert.Equal({"KELLER", "MOSER", "OLD"}, Sql("SELECT txtLstName FROM tabCom ORDER BY txtLstName").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+    End Sub
+
+    <Fact>
     Public Sub CupPointsFollowTheSchemeByRank()
         CreateRace()
         For bib As Integer = 1 To 4
