@@ -147,6 +147,9 @@ Partial Public Class frmTiming
         ' A click opens no edit box on the status, which is edited from the keyboard: Mono's edit
         ' box would take the second click, so a double-click never opened the status menu.
         If Control.MouseButtons <> MouseButtons.None And dgvFinished.Columns(e.ColumnIndex).Name = "txtStatus" & iRuns Then e.Cancel = True : Return
+        ' Mono moves into the next row while a row is leaving the view, before the rows follow it;
+        ' a row with nothing behind it yet opens no edit box.
+        If dgvFinished.Rows(e.RowIndex).DataBoundItem Is Nothing Then e.Cancel = True : Return
         ' Mono writes a typed value straight into the row, and a status can take it out of the view
         ' while the grid still ends its edit; inside the row's edit it waits for CellLeave.
         If dgvFinished.Columns(e.ColumnIndex).Name = "txtStatus" & iRuns Then CType(dgvFinished.Rows(e.RowIndex).DataBoundItem, DataRowView).BeginEdit()

@@ -98,24 +98,35 @@ Public Class TimingTests
     End Sub
 
     <Fact>
-    Public Sub StatusTypedInTheFinishedGridIsSavedAndLeavesIt()
+    Public Sub StatusTypedOrChosenInTheFinishedGridIsSavedAndLeavesIt()
         CreateRace()
-        AddCompetitor(1, "A", "W", "B2", "1VI", 1.0)
-        AddCompetitor(2, "B", "W", "B2", "1VI", 1.0)
-        Execute("UPDATE tabCom SET txtStatus1 = 'OK1'")
+        For bib As Integer = 1 To 3
+            AddCompetitor(bib, "C" & bib, "W", "B2", "1VI", 1.0)
+        Next
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', numR1FT = 60 + numBIB, numT1T = 60 + numBIB")
         Dim timing As frmTiming = Open(Of frmTiming)(frmMain.enumWindows.Timing)
-        Dim row As DataGridViewRow = timing.dgvFinished.Rows(0)
-        Dim bib As Integer = row.Cells("numBIB").Value
+        Dim grid As DataGridView = timing.dgvFinished
+        Dim typed As Integer = grid.Rows(0).Cells("numBIB").Value
 
-        timing.dgvFinished.CurrentCell = row.Cells("txtStatus1")
-        timing.dgvFinished.BeginEdit(True)
-        timing.dgvFinished.EditingControl.Text = "DNF1"
-        timing.dgvFinished.CurrentCell = row.Cells("txtStatusR")
-        Pump(Function() timing.dgvFinished.Rows.Count = 1)
+        grid.CurrentCell = grid.Rows(0).Cells("txtStatus1")
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = "DNF1"
+        grid.CurrentCell = grid.Rows(0).Cells("txtStatusR")
+        Pump(Function() grid.Rows.Count = 2)
+        Dim chosen As Integer = grid.Rows(0).Cells("numBIB").Value
+        ' A double-click on the status opens no edit box, only the status menu.
+        grid.EditMode = DataGridViewEditMode.EditProgrammatically
+        grid.CurrentCell = grid.Rows(0).Cells("txtStatus1")
+        grid.EditMode = DataGridViewEditMode.EditOnEnter
+        Raise(timing, "dgvFinished_CellDoubleClick", grid, New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, 0))
+        timing.tsmiDSQ.PerformClick()
+        timing.cmsTiming.Close()
+        Assert.Equal(1, grid.Rows.Count)
         CloseScreen()
 
-        Assert.Equal("DNF1", Competitor(bib)("txtStatus1"))
-        Assert.Equal("OK1", Competitor(3 - bib)("txtStatus1"))
+        Assert.Equal("DNF1", Competitor(typed)("txtStatus1"))
+        Assert.Equal("DSQ1", Competitor(chosen)("txtStatus1"))
+        Assert.Equal(1, Sql("SELECT COUNT(*) FROM tabCom WHERE txtStatus1 = 'OK1'").Rows(0)(0))
     End Sub
 
     <Fact>
