@@ -237,7 +237,8 @@ Partial Public Class frmTiming
             sTime = String.Empty
         End If
         ' Mono ends the row's edit when its current row changes, so the typed value is taken back
-        ' here and written (a status too, which CalcTiming does not take) once the grid has moved.
+        ' here. Once the grid has moved, a status is written again (CalcTiming writes the times),
+        ' with no current cell, so that no edit box is open while the row leaves the view.
         Dim oTyped As Object = dgvFinished.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
         rwEdit(0).CancelEdit()
 
