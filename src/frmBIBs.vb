@@ -475,6 +475,9 @@ Public Class frmBIBs
                                           bs.EndEdit()
                                           bs.RaiseListChangedEvents = True
                                           bs.ResetBindings(False)
+                                          ' The name combo shows a name still without BIB, as after a draw.
+                                          cboName.Text = Nothing
+                                          cboName.SelectedIndex = BindingContext(cboName.DataSource).Position
                                       End Sub))
 
     End Sub

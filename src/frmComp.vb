@@ -437,6 +437,8 @@ Public Class frmComp
                 MessageBox.Show("Import aborted!", Application.ProductName)
             End If
         End With
+        ' After Mono's dialogs no control holds the focus, as after the Import button's message.
+        txtSearch.Focus()
     End Sub
 
     ' Lastname upper casing

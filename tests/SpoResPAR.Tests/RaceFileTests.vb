@@ -119,6 +119,28 @@ Public Class RaceFileTests
     End Sub
 
     <Fact>
+    Public Sub ManualEntryAfterABibEditedInTheGridGivesItToANameStillWithout()
+        CreateRace()
+        For Each name As String In {"ALPHA", "BRAVO", "CHARLIE"}
+            AddCompetitor(0, name, "W", "LW2", "2ST", 0.9)
+        Next
+        Execute("UPDATE tabCom SET numBIB = NULL, numR1N = NULL")
+        Dim bibs As frmBIBs = Open(Of frmBIBs)(frmMain.enumWindows.BIBs)
+        Dim grid As DataGridView = bibs.dgvBIBs
+        grid.CurrentCell = grid("numBIB", grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Name").Value = bibs.cboName.Text).Index)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = "20"
+        Raise(grid, "ProcessDialogKey", Keys.Enter)
+        Pump()
+        bibs.txtBIB.Text = "21"
+
+        bibs.btnOK.PerformClick()
+        CloseScreen()
+
+        Assert.Equal("BRAVO", Competitor(21)("txtLstName"))
+    End Sub
+
+    <Fact>
     Public Sub DoSqlTellsTheRowsChanged()
         CreateRace()
         AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)
