@@ -235,6 +235,7 @@ Partial Public Class frmTiming
         Select Case cboFinCompFilter.SelectedIndex
             Case 0
                 _finishedView.RowFilter = "txtStatus" & iRuns & " LIKE 'OK*' AND txtSex = '" & Strings.Right(cboFinCategoryFilter.SelectedValue, 1) & "' AND txtCat = '" & Strings.Left(cboFinCategoryFilter.SelectedValue, 3) & "'"
+                _finishedView.Sort = "numT" & iRuns & "R, numBIB DESC"
             Case 1
                 _finishedView.RowFilter = "txtStatus" & iRuns & " = 'DNS" & iRuns & "' OR txtStatus" & iRuns & " = 'DNF" & iRuns & "' OR txtStatus" & iRuns & " = 'DSQ" & _
                                         iRuns & "' OR txtStatus" & iRuns & " = 'DNQ" & iRuns & "' OR txtStatus" & iRuns & " = 'NPS" & iRuns & "'"

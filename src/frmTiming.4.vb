@@ -156,6 +156,16 @@ Partial Public Class frmTiming
         sFinishedValue = dgvFinished.Rows(e.RowIndex).Cells(e.ColumnIndex).FormattedValue.ToString
     End Sub
 
+    Private Sub dgvFinished_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dgvFinished.CellEndEdit
+        ' Mono's Enter in the last row ends the edit but stays in the cell; moving on to the reason
+        ' lets CellLeave take the status, as after Tab.
+        If dgvFinished.Columns(e.ColumnIndex).Name <> "txtStatus" & iRuns Then Return
+        Dim oCell As DataGridViewCell = dgvFinished.CurrentCell
+        BeginInvoke(New NoArgCallback(Sub()
+                                          If dgvFinished.CurrentCell Is oCell Then dgvFinished.CurrentCell = oCell.OwningRow.Cells("txtStatusR")
+                                      End Sub))
+    End Sub
+
     Private Sub dgvCurrent_CellLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvCurrent.CellLeave
         ' CellLeave fires on every cell change, so only an edited cell is processed. EndEdit
         ' commits the typed text so Value holds it.

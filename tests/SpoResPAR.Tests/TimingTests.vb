@@ -130,6 +130,39 @@ Public Class TimingTests
     End Sub
 
     <Fact>
+    Public Sub StatusTypedIntoTheLastFinishedRowAndEndedWithEnterIsSaved()
+        CreateRace()
+        AddCompetitor(1, "C1", "W", "B2", "1VI", 1.0)
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', numR1FT = 61, numT1T = 61")
+        Dim timing As frmTiming = Open(Of frmTiming)(frmMain.enumWindows.Timing)
+        Dim grid As DataGridView = timing.dgvFinished
+
+        grid.CurrentCell = grid.Rows(0).Cells("txtStatus1")
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = "DNF1"
+        Raise(grid, "ProcessDialogKey", Keys.Enter)
+        Pump(Function() grid.Rows.Count = 0)
+        CloseScreen()
+
+        Assert.Equal("DNF1", Competitor(1)("txtStatus1"))
+    End Sub
+
+    <Fact>
+    Public Sub RankedFinishersAreOrderedByRankAgainAfterTheNotRankedOnes()
+        CreateRace()
+        AddCompetitor(1, "C1", "W", "B2", "1VI", 1.0)
+        AddCompetitor(2, "C2", "W", "B2", "1VI", 1.0)
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', numT1T = 63 - numBIB, numT1R = 3 - numBIB")
+        Dim timing As frmTiming = Open(Of frmTiming)(frmMain.enumWindows.Timing)
+
+        timing.cboFinCompFilter.SelectedIndex = 1
+        timing.cboFinCompFilter.SelectedIndex = 0
+
+        Assert.Equal(2, timing.dgvFinished.Rows(0).Cells("numBIB").Value)
+        CloseScreen()
+    End Sub
+
+    <Fact>
     Public Sub TimyLinesStartAndFinishTheCompetitor()
         CreateRace()
         AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)
