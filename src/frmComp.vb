@@ -165,6 +165,19 @@ Public Class frmComp
         Next
     End Sub
 
+    ''' <summary>
+    ''' Once a row has been begun, Mono's grid stays in its new-row state while competitors are added
+    ''' or deleted, and shows its last competitor as the new row; cancelling in that row ends the
+    ''' state and adds the new row below.
+    ''' </summary>
+    Private Sub EndNewRowState()
+        If dgvComp.RowCount > 0 AndAlso dgvComp.RowCount = objBS.Count Then
+            objBS.EndEdit()
+            dgvComp.CurrentCell = dgvComp("txtLstName", dgvComp.RowCount - 1)
+            dgvComp.CancelEdit()
+        End If
+    End Sub
+
     Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
         Try
             ' "*" is the default pattern and matches every row. The combo text serves as the
@@ -204,6 +217,7 @@ Public Class frmComp
 
         ' Without its new row, Mono's grid does not begin a row there while competitors are added.
         dgvComp.AllowUserToAddRows = False
+        DropEmptyRows()
         For Each objDgvRow In dgvImport.SelectedRows
             ' A row is added only when SearchGridValue returns False for its IPC-Code, so
             ' selecting a competitor again does not insert a second row.
@@ -251,7 +265,16 @@ Public Class frmComp
             ' The counter is refreshed for every selected row, including skipped duplicates.
             txtImp.Text = iImp
         Next
+        If iImp > 0 Then
+            ' The race file gives the written competitors their CompID, which the commands of the
+            ' command builder find a row by; so tabCom is read again, as in Load (with AddWithKey
+            ' the rows the grid begins would get a CompID and no longer count as empty).
+            objDA.MissingSchemaAction = MissingSchemaAction.Add
+            objDt.Clear()
+            objDA.Fill(objDS, "tabCom")
+        End If
         dgvComp.AllowUserToAddRows = True
+        EndNewRowState()
         txtSearch.Text = txtSearch.Text
         txtSearch.Focus()
     End Sub
@@ -283,8 +306,9 @@ Public Class frmComp
                     Next
                 End If
                 DropEmptyRows()
-                frmMain.lblStatusInfo.Text = objDA.Update(objDS.Tables("tabCom")) & " Dataset(s) deleted"
-                objDS.Tables("tabCom").AcceptChanges()
+                ' Only the deletions are written; typed competitors are inserted when the screen closes.
+                frmMain.lblStatusInfo.Text = objDA.Update(objDS.Tables("tabCom").Select("", "", DataViewRowState.Deleted)) & " Dataset(s) deleted"
+                EndNewRowState()
             Catch
             End Try
         End If

@@ -23,7 +23,7 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub ImportedCompetitorsAllShowAndDeleteRemovesTheSelectedOne()
+    Public Sub ImportedCompetitorsAllShowAndDeleteRemovesAnImportedOne()
         CreateRace()
         AddCompetitor(1, "OLD", "W", "LW2", "2ST", 0.9)
         WriteImportList({"1001", "MEIER", "Anna", "SUI", "W", "01.01.1998", "LW2", "30,5", "GSW", ""},
@@ -38,11 +38,11 @@ Public Class DataTests
         Raise(comp, "btnImp_Click", comp, EventArgs.Empty)
         Dim shown As String() = comp.dgvComp.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("txtLstName").Value)).ToArray()
         Assert.Equal({"HUBER", "MEIER", "OLD", "ROSSI", "SMITH"}, shown.OrderBy(Function(n) n))
-        comp.dgvComp.Rows.Cast(Of DataGridViewRow).Single(Function(r) "OLD".Equals(r.Cells("txtLstName").Value)).Selected = True
+        comp.dgvComp.Rows.Cast(Of DataGridViewRow).Single(Function(r) "MEIER".Equals(r.Cells("txtLstName").Value)).Selected = True
         Raise(comp, "dgvComp_KeyDown", comp.dgvComp, New KeyEventArgs(Keys.Delete))
         CloseScreen()
 
-        Assert.Equal({"HUBER", "MEIER", "ROSSI", "SMITH"}, Sql("SELECT txtLstName FROM tabCom ORDER BY txtLstName").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+        Assert.Equal({"HUBER", "OLD", "ROSSI", "SMITH"}, Sql("SELECT txtLstName FROM tabCom ORDER BY txtLstName").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
     End Sub
 
     <Fact>
