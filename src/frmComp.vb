@@ -157,11 +157,12 @@ Public Class frmComp
 
     ''' <summary>
     ''' Mono's grid begins a data row each time its current cell enters the new row, also when
-    ''' nothing is typed there; the rows left empty are dropped before the competitors are saved.
+    ''' nothing is typed there (an edit box left empty gives an empty text); the rows left empty are
+    ''' dropped before the competitors are saved.
     ''' </summary>
     Private Sub DropEmptyRows()
         For Each objRow As DataRow In objDS.Tables("tabCom").Select("", "", DataViewRowState.Added)
-            If objRow.ItemArray.All(Function(v) v Is DBNull.Value) Then objRow.Delete()
+            If objRow.ItemArray.All(Function(v) v.ToString.Trim = "") Then objRow.Delete()
         Next
     End Sub
 
@@ -215,6 +216,9 @@ Public Class frmComp
         objDT3 = objDS3.Tables(0)
         objDV3 = New DataView(objDT3)
 
+        ' The current cell leaves the new row first, as on Delete, so that Mono's grid takes no
+        ' imported competitor for its new row.
+        dgvComp.CurrentCell = Nothing
         ' Without its new row, Mono's grid does not begin a row there while competitors are added.
         dgvComp.AllowUserToAddRows = False
         DropEmptyRows()

@@ -46,6 +46,32 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub ImportWithAnEmptyEditBoxInTheNewRowDeletesNoneAndWritesNoEmptyCompetitor()
+        CreateRace()
+        AddCompetitor(1, "OLD", "W", "LW2", "2ST", 0.9)
+        WriteImportList({"2001", "KAPPA", "Anna", "SUI", "W", "01.01.1998", "LW2", "30,5", "GSW", ""},
+                        {"2003", "MU", "Lena", "AUT", "W", "02.02.1999", "B2", "40", "GSW", ""})
+        Dim comp As frmComp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
+        Dim grid As DataGridView = comp.dgvComp
+        ' A first click into the new row, then a second one that opens the edit box; nothing is typed.
+        grid.CurrentCell = grid("txtLstName", grid.NewRowIndex)
+        Raise(comp, "dgvComp_MouseDown", grid, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        grid.BeginEdit(True)
+        ' Pressing Import takes the focus from the grid.
+        Raise(grid, "OnLeave", EventArgs.Empty)
+        For Each row As DataGridViewRow In comp.dgvImport.Rows
+            row.Selected = True
+        Next
+
+        Raise(comp, "btnImp_Click", comp, EventArgs.Empty)
+        grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) "OLD".Equals(r.Cells("txtLstName").Value)).Selected = True
+        Raise(comp, "dgvComp_KeyDown", grid, New KeyEventArgs(Keys.Delete))
+        CloseScreen()
+
+        Assert.Equal({"KAPPA", "MU"}, Sql("SELECT txtLstName FROM tabCom ORDER BY txtLstName").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+    End Sub
+
+    <Fact>
     Public Sub CompetitorsTypedAfterASecondClickIntoTheNewRowAreSaved()
         CreateRace()
         AddCompetitor(1, "OLD", "W", "LW2", "2ST", 0.9)
