@@ -105,7 +105,8 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' Access SQL runs as it is: [brackets] quote names in SQLite too, and &amp; outside quoted
-        ''' text joins text as SQLite's || does.
+        ''' text joins text as SQLite's || does; a [name] it joins counts as empty text when Null, as
+        ''' with Access's &amp;.
         ''' </summary>
         Public Overrides Property CommandText As String
             Get
@@ -119,7 +120,7 @@ Namespace Global.System.Data.OleDb
                     If c = "'"c Then quoted = Not quoted
                     sql.Append(If(c = "&"c And Not quoted, "||", c))
                 Next
-                _inner.CommandText = sql.ToString
+                _inner.CommandText = Text.RegularExpressions.Regex.Replace(sql.ToString, "\[[^\]]*\](?=\s*\|\|)|(?<=\|\|\s*)\[[^\]]*\]", "IFNULL($0, '')")
             End Set
         End Property
 

@@ -148,6 +148,8 @@ Public Class RaceFileTests
 
         Assert.Equal("2 Dataset(s) saved!", Database.DoSQL(Database.getConn(), "UPDATE tabCom SET txtNat = 'AUT'"))
         Assert.Equal("A Test", Sql("SELECT [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE numBIB = 1").Rows(0)(0))
+        Execute("INSERT INTO tabCom (numBIB, txtLstName) VALUES (3, 'C')")
+        Assert.Equal("C ", Sql("SELECT [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE numBIB = 3").Rows(0)(0))
     End Sub
 
     <Fact>
