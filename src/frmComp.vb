@@ -338,6 +338,10 @@ Public Class frmComp
         ' shows a copy with no competitor behind it; so it is committed at once, unannounced.
         If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(objBS(e.NewIndex), DataRowView).IsNew Then
             objBS.RaiseListChangedEvents = False
+            ' In a view sorted by a header click the committed row would move away from the grid's
+            ' new row, whose edits would then go to another competitor; so the sort is removed.
+            objBS.RemoveSort()
+            If dgvComp.SortedColumn IsNot Nothing Then dgvComp.SortedColumn.HeaderCell.SortGlyphDirection = SortOrder.None
             CType(objBS(e.NewIndex), DataRowView).EndEdit()
             objBS.RaiseListChangedEvents = True
         End If

@@ -72,11 +72,13 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub CompetitorsTypedAfterASecondClickIntoTheNewRowAreSaved()
+    Public Sub CompetitorsTypedAfterASecondClickIntoTheNewRowOfASortedGridAreSaved()
         CreateRace()
         AddCompetitor(1, "OLD", "W", "LW2", "2ST", 0.9)
         Dim comp As frmComp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
         Dim grid As DataGridView = comp.dgvComp
+        ' A click on the Last-Name header sorts the grid.
+        grid.Sort(grid.Columns("txtLstName"), ComponentModel.ListSortDirection.Ascending)
         For Each name As String In {"KELLER", "MOSER"}
             ' A first click into the new row, then a second one that opens the edit box.
             grid.CurrentCell = grid("txtLstName", grid.NewRowIndex)
