@@ -219,6 +219,9 @@ Public Class frmComp
         ' The current cell leaves the new row first, as on Delete, so that Mono's grid takes no
         ' imported competitor for its new row.
         dgvComp.CurrentCell = Nothing
+        ' The row Mono's grid begins while doing so is ended, so that no later cancel removes the
+        ' competitor that the import puts at its place.
+        objBS.EndEdit()
         ' Without its new row, Mono's grid does not begin a row there while competitors are added.
         dgvComp.AllowUserToAddRows = False
         DropEmptyRows()
@@ -326,9 +329,11 @@ Public Class frmComp
         Next
     End Sub
 
-    Private Sub dgvComp_MouseDown(sender As Object, e As MouseEventArgs) Handles dgvComp.MouseDown
+    Private Sub dgvComp_MouseDown(sender As Object, e As EventArgs) Handles dgvComp.MouseDown, dgvComp.PreviewKeyDown
         ' A second click into the new row opens an edit box before a key press has ended the row's
         ' edit, and ending that edit box then fails inside Mono's grid; so the click ends it first.
+        ' Tab moves the cell before any KeyDown, and Mono's grid would then remove the row it still
+        ' addresses; so a key ends it first too.
         If Not dgvComp.IsCurrentCellInEditMode Then objBS.EndEdit()
     End Sub
 

@@ -93,6 +93,40 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub AnImportAfterOneClickIntoTheNewRowShowsEveryCompetitorAndTabAfterOneClickMovesOn()
+        CreateRace()
+        AddCompetitor(1, "OLD", "W", "LW2", "2ST", 0.9)
+        WriteImportList({"2001", "KAPPA", "Anna", "SUI", "W", "01.01.1998", "LW2", "30,5", "GSW", ""},
+                        {"2002", "LAMBDA", "Lena", "AUT", "W", "02.02.1999", "B2", "40", "GSW", ""},
+                        {"2003", "MU", "Mia", "CAN", "W", "03.03.1994", "LW2", "20", "GSW", ""})
+        Dim comp As frmComp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
+        Dim grid As DataGridView = comp.dgvComp
+        ' One click into the new row, then an import of three.
+        grid.CurrentCell = grid("txtLstName", grid.NewRowIndex)
+        For Each row As DataGridViewRow In comp.dgvImport.Rows
+            row.Selected = True
+        Next
+
+        Raise(comp, "btnImp_Click", comp, EventArgs.Empty)
+        Dim shown As String() = grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("txtLstName").Value).OfType(Of String).Where(Function(n) n <> "").ToArray()
+        Assert.Equal({"KAPPA", "LAMBDA", "MU", "OLD"}, shown.OrderBy(Function(n) n))
+        CloseScreen()
+        ' On the next visit one click into the new row's RSC cell, then Tab, which the grid takes
+        ' before any KeyDown.
+        comp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
+        grid = comp.dgvComp
+        grid.CurrentCell = grid("txtRSC", grid.NewRowIndex)
+        Raise(grid, "OnPreviewKeyDown", New PreviewKeyDownEventArgs(Keys.Tab))
+        Raise(grid, "ProcessDialogKey", Keys.Tab)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = "PSI"
+        Raise(grid, "ProcessDialogKey", Keys.Enter)
+        CloseScreen()
+
+        Assert.Equal({"KAPPA", "LAMBDA", "MU", "OLD", "PSI"}, Sql("SELECT txtLstName FROM tabCom ORDER BY txtLstName").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+    End Sub
+
+    <Fact>
     Public Sub CupPointsFollowTheSchemeByRank()
         CreateRace()
         For bib As Integer = 1 To 4
