@@ -162,9 +162,14 @@ Public Class frmComp
     ''' </summary>
     Private Sub DropEmptyRows()
         For Each objRow As DataRow In objDS.Tables("tabCom").Select("", "", DataViewRowState.Added)
-            If objRow.ItemArray.All(Function(v) v.ToString.Trim = "") Then objRow.Delete()
+            If IsEmptyRow(objRow) Then objRow.Delete()
         Next
     End Sub
+
+    ''' <summary>A row the grid has begun with nothing typed in it; the Update menu leaves it out.</summary>
+    Private Function IsEmptyRow(objRow As DataRow) As Boolean
+        Return objRow.RowState = DataRowState.Added AndAlso objRow.ItemArray.All(Function(v) v.ToString.Trim = "")
+    End Function
 
     ''' <summary>
     ''' Once a row has been begun, Mono's grid stays in its new-row state while competitors are added
@@ -486,7 +491,7 @@ Public Class frmComp
             Try
                 ' Cells that cannot be converted are skipped by the catch. The change reaches the
                 ' database only when the form closes.
-                objDR.Cells("txtLstName").Value = UCase(objDR.Cells("txtLstName").Value)
+                objDR.Cells("txtLstName").Value = UCase(CStr(objDR.Cells("txtLstName").Value))
             Catch
             End Try
         Next
@@ -513,7 +518,7 @@ Public Class frmComp
 
         For Each objDR In dgvComp.Rows
             Try
-                objDR.Cells("txtFstName").Value = UCase(objDR.Cells("txtFstName").Value)
+                objDR.Cells("txtFstName").Value = UCase(CStr(objDR.Cells("txtFstName").Value))
             Catch
             End Try
         Next
@@ -546,6 +551,7 @@ Public Class frmComp
         ' A code missing from the list makes dvImp(0) throw, and such rows get 999.99. A listed
         ' code with no points gets 999.0. The changes stay in memory until the form closes.
         For Each objDgvRow In objDt.Rows
+            If IsEmptyRow(objDgvRow) Then Continue For
             Try
                 dvImp.RowFilter = "[IPC-Code] = " & objDgvRow("txtCode")
                 If dvImp(0)("Points") Is DBNull.Value Then
@@ -590,6 +596,7 @@ Public Class frmComp
 
         ' Update in function to Class
         For Each objDtRw In objDt.Rows
+            If IsEmptyRow(objDtRw) Then Continue For
             Try
                 objDV.RowFilter = "Name = '" & objDtRw("txtCla") & "'"
                 objDtRw("numFact") = Replace(objDV(0)("DH-Factor"), ".", ",")
@@ -617,6 +624,7 @@ Public Class frmComp
 
         ' Update in function to Class
         For Each objDtRw In objDt.Rows
+            If IsEmptyRow(objDtRw) Then Continue For
             Try
                 objDV.RowFilter = "Name = '" & objDtRw("txtCla") & "'"
                 objDtRw("numFact") = Replace(objDV(0)("SG-Factor"), ".", ",")
@@ -644,6 +652,7 @@ Public Class frmComp
 
         ' Update in function to Class
         For Each objDtRw In objDt.Rows
+            If IsEmptyRow(objDtRw) Then Continue For
             Try
                 objDV.RowFilter = "Name = '" & objDtRw("txtCla") & "'"
                 objDtRw("numFact") = Replace(objDV(0)("GS-Factor"), ".", ",")
@@ -671,6 +680,7 @@ Public Class frmComp
 
         ' Update in function to Class
         For Each objDtRw In objDt.Rows
+            If IsEmptyRow(objDtRw) Then Continue For
             Try
                 objDV.RowFilter = "Name = '" & objDtRw("txtCla") & "'"
                 objDtRw("numFact") = Replace(objDV(0)("SL-Factor"), ".", ",")

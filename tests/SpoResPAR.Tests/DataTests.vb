@@ -127,6 +127,24 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub UpperCasingAndUpdatedPointsAfterOneClickIntoTheNewRowAddNoCompetitor()
+        CreateRace()
+        AddCompetitor(1, "Old", "W", "LW2", "2ST", 0.9)
+        WriteImportList({"2001", "KAPPA", "Anna", "SUI", "W", "01.01.1998", "LW2", "30,5", "GSW", ""})
+        Dim comp As frmComp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
+        Dim grid As DataGridView = comp.dgvComp
+        grid.CurrentCell = grid("txtLstName", grid.NewRowIndex)
+
+        Raise(comp, "mnuFormatLstUpper_Click", comp, EventArgs.Empty)
+        Raise(comp, "mnuUpdatePts_Click", comp, EventArgs.Empty)
+        CloseScreen()
+
+        Dim rows As DataRow() = Sql("SELECT txtLstName, numPtsAct FROM tabCom").Rows.Cast(Of DataRow).ToArray()
+        Assert.Equal("OLD", rows.Single()(0))
+        Assert.Equal(999.99, rows.Single()(1))
+    End Sub
+
+    <Fact>
     Public Sub CupPointsFollowTheSchemeByRank()
         CreateRace()
         For bib As Integer = 1 To 4
