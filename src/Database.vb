@@ -188,9 +188,8 @@ Module Database
         objCmd.CommandText = "Select txtSysParaValue FROM tabSysPara WHERE SysParaID = ?"
         objCmd.Parameters.AddWithValue("@SysParaID", If(strSysParaID, ""))
         Dim rd As OleDb.OleDbDataReader = objCmd.ExecuteReader
-        ' When no row matches, this returns False and reading the field below throws.
-        rd.Read()
-        If IsDBNull(rd("txtSysParaValue")) Then
+        ' When no row matches, Read returns False and the value is "".
+        If Not rd.Read() OrElse IsDBNull(rd("txtSysParaValue")) Then
             getSysPara = ""
         Else
             getSysPara = CStr(rd("txtSysParaValue"))
@@ -209,10 +208,9 @@ Module Database
         objCmd.CommandText = "SELECT " & strValue & " FROM " & strTable & " WHERE " & strIDField & " = ?"
         objCmd.Parameters.AddWithValue("@" & strIDField, If(strID, ""))
         Dim rd As OleDb.OleDbDataReader = objCmd.ExecuteReader
-        rd.Read()
         ' strValue is both the column list and the field read back, so it must be a single column
-        ' name; only the ID value goes in as a parameter.
-        If IsDBNull(rd(strValue)) Then
+        ' name; only the ID value goes in as a parameter. No matching row gives "".
+        If Not rd.Read() OrElse IsDBNull(rd(strValue)) Then
             getRaceData = ""
         Else
             getRaceData = CStr(rd(strValue))

@@ -350,7 +350,8 @@ Public Class frmBIBs
         Dim iBIB As Integer
 
         'Rndnumber
-        Dim iRndBIB As New Random
+        ' One generator for every draw: new ones made within milliseconds share their seed.
+        Static iRndBIB As New Random
 
         'Counter BIB, Rndcounter & Control
         Dim iBIBCount As Integer = 1
@@ -556,6 +557,8 @@ Public Class frmBIBs
         ' the name list, because the list shows only rows without a BIB.
         ' Mono's bound combo can show a name without selecting it; the name shown is the one meant.
         If cboName.SelectedValue Is Nothing Then cboName.SelectedIndex = cboName.FindStringExact(cboName.Text)
+        ' With no competitor chosen there is nobody to give the BIB to.
+        If cboName.SelectedValue Is Nothing Then cboName.Select() : Exit Sub
         dr = dt.Select("CompID = " & cboName.SelectedValue)
         dr(0).Item("numBIB") = txtBIB.Text
         dr(0).Item("txtStatus1") = "PRE1"
@@ -717,8 +720,9 @@ Public Class frmBIBs
         'Field nummerieren löschen
         For Each dr As DataRow In dtCom.Rows
             ' All run-2 numbers are cleared so that no row keeps a number from an earlier
-            ' preparation.
+            ' preparation, nor the not-qualified marks it gave for run 3.
             dr.Item("numR2N") = DBNull.Value
+            If dr.Item("txtStatus3").ToString = "DNQ2" Then dr.Item("txtStatus3") = "PRE3" : dr.Item("numR2Sort") = 0
         Next
 
         'Alle Daten raus die zurückgezogen, DNF usw sind

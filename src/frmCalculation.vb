@@ -119,6 +119,13 @@ Public Class frmCalculation
                     btnPenaltyCalculation.Enabled = False
                     btnCupPointsCalculation.Text = "No results for run 3 !"
                     btnCupPointsCalculation.Enabled = False
+                Else
+                    btnRacePointsCalculation.Text = "Race-Point Calculation"
+                    btnRacePointsCalculation.Enabled = True
+                    btnPenaltyCalculation.Text = "Penalty Calculation"
+                    btnPenaltyCalculation.Enabled = True
+                    btnCupPointsCalculation.Text = "Cup-Point Calculation"
+                    btnCupPointsCalculation.Enabled = True
                 End If
 
                 .Columns("txtT3T").Visible = True
@@ -137,6 +144,13 @@ Public Class frmCalculation
                     btnPenaltyCalculation.Enabled = False
                     btnCupPointsCalculation.Text = "No results for run 2 !"
                     btnCupPointsCalculation.Enabled = False
+                Else
+                    btnRacePointsCalculation.Text = "Race-Point Calculation"
+                    btnRacePointsCalculation.Enabled = True
+                    btnPenaltyCalculation.Text = "Penalty Calculation"
+                    btnPenaltyCalculation.Enabled = True
+                    btnCupPointsCalculation.Text = "Cup-Point Calculation"
+                    btnCupPointsCalculation.Enabled = True
                 End If
 
                 .Columns("txtT2T").Visible = True
@@ -591,10 +605,11 @@ Public Class frmCalculation
 
         'Bestehende Punkte löschen
         For i As Integer = 0 To dvRacePts.Count - 1
-            ' Ranks are given by position in the time-sorted view, so equal times still get
-            ' distinct ranks 1, 2, 3 and so on. Old points are cleared at the same time.
+            ' Ranks are given by position in the time-sorted view, and an equal time takes the
+            ' rank before it, so 60.00, 61.00, 61.00, 62.00 rank 1, 2, 2, 4. Old points are
+            ' cleared at the same time.
             dvRacePts(i).Item("numPtsRace") = DBNull.Value
-            dvRacePts(i).Item("numPCR") = i + 1
+            dvRacePts(i).Item("numPCR") = If(i > 0 AndAlso dvRacePts(i).Item("numT" & iRun & "T") = dvRacePts(i - 1).Item("numT" & iRun & "T"), dvRacePts(i - 1).Item("numPCR"), i + 1)
         Next i
         ' Cleared points and new ranks are written before the points are computed. A failure in
         ' the second pass therefore leaves ranks saved and points empty.
@@ -1159,9 +1174,8 @@ Public Class frmCalculation
                         Next i
 
                         ' Rows past the first five are blanked only after both sums are taken, so
-                        ' the grid and the XML show just the five counted rows. iCntRows bounds
-                        ' this loop.
-                        For i As Integer = 5 To iCntRows - 1
+                        ' the grid and the XML show just the five counted rows.
+                        For i As Integer = 5 To dvCalc.Count - 1
                             dvCalc(i).Item("PointBest5") = DBNull.Value
                             dvCalc(i).Item("PointRace") = DBNull.Value
                         Next i

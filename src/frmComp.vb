@@ -553,7 +553,7 @@ Public Class frmComp
         For Each objDgvRow In objDt.Rows
             If IsEmptyRow(objDgvRow) Then Continue For
             Try
-                dvImp.RowFilter = "[IPC-Code] = " & objDgvRow("txtCode")
+                dvImp.RowFilter = "[IPC-Code] = '" & objDgvRow("txtCode") & "'"
                 If dvImp(0)("Points") Is DBNull.Value Then
                     objDgvRow("numPtsAct") = 999.0
                 Else
@@ -562,6 +562,7 @@ Public Class frmComp
                 dvImp.RowFilter = ""
             Catch
                 objDgvRow("numPtsAct") = 999.99
+                dvImp.RowFilter = ""
             End Try
         Next
     End Sub

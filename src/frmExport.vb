@@ -45,6 +45,7 @@ Public Class frmExport
             MsgBox("No IPC-competition-code found!" & vbNewLine &
                    "The IPC-upload of races without competition-code Is Not possible.",
                    MsgBoxStyle.Critical)
+            objConn.Close()
             Exit Sub
         End If
         ' The output file is named from the competition code plus the discipline. The success
@@ -107,6 +108,7 @@ Public Class frmExport
                     ' Apostrophes are doubled so the value cannot break the SQL string.
                     objRead3 = Database.getRD("SELECT * FROM tabSysPara WHERE SysParaID = 'dblPenAppl" & Replace(CStr(Nz(objRead2.Item("txtSex"), "")), "'", "''") & "'", objConn, True)
                     dblPen = objRead3("txtSysParaValue")
+                    objRead3.Close()
                     .WriteElementString("pen", Format(dblPen, "0.00").Replace(",", "."))
                     ' The result is the penalty plus the race points. For example, 5.00 + 12.34
                     ' gives 17.34.
@@ -140,6 +142,8 @@ Public Class frmExport
                             strStatus = "DNS"
                         Case "NPS1", "NPS2", "NPS3"
                             strStatus = "NPS"
+                        Case Else
+                            strStatus = ""
                     End Select
                     .WriteElementString("stat", strStatus)
                     .WriteStartElement("p")
@@ -176,6 +180,10 @@ Public Class frmExport
     Private Sub btnExportAll_Click(sender As Object, e As EventArgs) Handles btnExportAll.Click
         Dim adpt As OleDbDataAdapter
         Dim mySet As New DataSet
+        If My.Settings.strDataPath = "NOTHING" Then
+            MessageBox.Show("The race has not been saved!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Try
             Database.objConnRAC = Database.getConn
             adpt = New OleDbDataAdapter("SELECT * From tabCom", Database.objConnRAC)
@@ -192,6 +200,7 @@ Public Class frmExport
             MessageBox.Show("All data's exported!")
         Catch
             MessageBox.Show(ErrorToString)
+            Database.objConnRAC.Close()
         End Try
     End Sub
     Private Shared Function Quotevalue(ByVal value As String) As String

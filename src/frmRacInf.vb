@@ -144,6 +144,8 @@ Public Class frmRacInf
             'Laden DS/DA...
             Dim conR As OleDbConnection = Database.getConn()
             Dim da0 As New OleDb.OleDbDataAdapter(strSQL, conR)
+            ' A tabCom an earlier click left in ds is read anew with this query's columns.
+            If ds.Tables.Contains("tabCom") Then ds.Tables.Remove("tabCom")
             da0.Fill(ds, "tabCom")
             Dim dt As DataTable = ds.Tables("tabCom")
             'Werte leerer/Null setzen
@@ -221,7 +223,8 @@ Public Class frmRacInf
             'Laden DS/DA...
             Dim da0 As New OleDb.OleDbDataAdapter(strSQL, conRac)
             ' The rows go into the form's shared DataSet, so the tabCom table stays in ds after
-            ' the click.
+            ' the click; the next click reads it anew.
+            If ds.Tables.Contains("tabCom") Then ds.Tables.Remove("tabCom")
             da0.Fill(ds, "tabCom")
             Dim dt As DataTable = ds.Tables("tabCom")
             'Werte leerer/Null setzen

@@ -117,6 +117,7 @@ Public Class frmStart
                         strFile = System.IO.Path.GetFileName(strFile)
                         If System.IO.File.Exists(strPath & "\" & strFile) Then
                             If MessageBox.Show("A race with this name is already in existance." & vbCrLf & "Do you want to overwrite the existing race?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+                                Cursor = Cursors.Default
                                 Exit Sub
                             End If
                         End If
@@ -154,6 +155,11 @@ Public Class frmStart
 
     Private Sub mnuSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveAs.Click
         Dim strFile As String, strPath As String
+        ' As in Save, there must be a working copy to save.
+        If Not System.IO.File.Exists(Application.StartupPath & "\SpoRes.accdb") Then
+            MessageBox.Show("There is no race open!", "Missing Race", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
         With New SaveFileDialog
             strFile = ""
             strPath = ""

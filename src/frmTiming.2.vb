@@ -90,9 +90,9 @@ Partial Public Class frmTiming
 
     End Sub
     ''' <summary>
-    ''' Runs on the UI thread through BeginInvoke. Only the first CR-terminated line is handled per
-    ''' call. With "A\rB\r" buffered, "A\r" goes out with its CR and "B\r" waits for the next chunk.
-    ''' Bytes outside ASCII become "?".
+    ''' Runs on the UI thread through BeginInvoke. Every CR-terminated line is handled, in order:
+    ''' with "A\rB\r" buffered, "A\r" goes out with its CR, then "B\r". Bytes outside ASCII become
+    ''' "?".
     ''' </summary>
     Private Sub BytesReceived1(ByVal Bytes() As Byte)
 
@@ -113,7 +113,7 @@ Partial Public Class frmTiming
         iStart = InStr(sReadBuffer1, Chr(13))
 
         'Look for more message data
-        If iStart > 0 Then
+        While iStart > 0
 
             'Place completed message in temp 
             Dim sTemp = Strings.Left(sReadBuffer1, iStart)
@@ -152,7 +152,8 @@ Partial Public Class frmTiming
 
             'Save extra data
             sReadBuffer1 = Strings.Right(sReadBuffer1, Len(sReadBuffer1) - iStart)
-        End If
+            iStart = InStr(sReadBuffer1, Chr(13))
+        End While
 
     End Sub
 
@@ -179,7 +180,7 @@ Partial Public Class frmTiming
         iStart = InStr(sReadBuffer2, Chr(13))
 
         'Look for more message data
-        If iStart > 0 Then
+        While iStart > 0
 
             'Place completed message in temp 
             sTemp = Strings.Left(sReadBuffer2, iStart)
@@ -216,7 +217,8 @@ Partial Public Class frmTiming
 
             'Save extra data
             sReadBuffer2 = Strings.Right(sReadBuffer2, Len(sReadBuffer2) - iStart)
-        End If
+            iStart = InStr(sReadBuffer2, Chr(13))
+        End While
 
     End Sub
     Public Function getComp() As DataSet

@@ -13,8 +13,8 @@ Partial Public Class frmTiming
         dt = _dataSet.Tables("tabCom")
 
         ' Only the status column of the current run (txtStatus1, txtStatus2, ...) opens the menu.
-        ' A double-click anywhere else picks the competitor.
-        If dgvStartlist.Rows(e.RowIndex).Cells(e.ColumnIndex).OwningColumn.Name = "txtStatus" & iRuns Then
+        ' A double-click anywhere else, the row header too, picks the competitor.
+        If e.ColumnIndex >= 0 AndAlso dgvStartlist.Rows(e.RowIndex).Cells(e.ColumnIndex).OwningColumn.Name = "txtStatus" & iRuns Then
             cmsTiming.Show(MousePosition.X, MousePosition.Y)
             ' ContextMenuStrip.Show does not block, and an item click arrives later through the
             ' message loop. So rwStatus is set before any menu handler can run, even though it is
@@ -32,6 +32,9 @@ Partial Public Class frmTiming
             lblName.Text = rwStatus(0)("Name")
             NpcLabel.Text = rwStatus(0)("txtNat")
             lblClass.Text = rwStatus(0)("txtCla")
+            ' The previous run's final time shows with or without the scoreboard.
+            dFTPrev = If(iRuns = 1 OrElse IsDBNull(rwStatus(0)("numR" & iRuns - 1 & "FT")), 0, rwStatus(0)("numR" & iRuns - 1 & "FT"))
+            lblRunTime.Text = clK.TTS(dFTPrev, 100, False)
 
             If SbSerialPort.IsOpen Then
                 sSBBib = sBibCurr
@@ -77,7 +80,7 @@ Partial Public Class frmTiming
         Dim dt As DataTable
         dt = _dataSet.Tables("tabCom")
 
-        If dgvCurrent.Rows(e.RowIndex).Cells(e.ColumnIndex).OwningColumn.Name = "txtStatus" & iRuns Then
+        If e.ColumnIndex >= 0 AndAlso dgvCurrent.Rows(e.RowIndex).Cells(e.ColumnIndex).OwningColumn.Name = "txtStatus" & iRuns Then
             cmsTiming.Show(MousePosition.X, MousePosition.Y)
             rwStatus = dt.Select("CompID = " & dgvCurrent.Rows(e.RowIndex).Cells(0).Value.ToString)
         Else
@@ -90,6 +93,9 @@ Partial Public Class frmTiming
             lblName.Text = rwStatus(0)("Name")
             NpcLabel.Text = rwStatus(0)("txtNat")
             lblClass.Text = rwStatus(0)("txtCla")
+            ' The previous run's final time shows with or without the scoreboard.
+            dFTPrev = If(iRuns = 1 OrElse IsDBNull(rwStatus(0)("numR" & iRuns - 1 & "FT")), 0, rwStatus(0)("numR" & iRuns - 1 & "FT"))
+            lblRunTime.Text = clK.TTS(dFTPrev, 100, False)
 
             If SbSerialPort.IsOpen Then
                 sSBBib = sBibCurr
@@ -125,7 +131,7 @@ Partial Public Class frmTiming
             Return
         End If
 
-        If dgvFinished.Rows(e.RowIndex).Cells(e.ColumnIndex).OwningColumn.Name = "txtStatus" & iRuns Then
+        If e.ColumnIndex >= 0 AndAlso dgvFinished.Rows(e.RowIndex).Cells(e.ColumnIndex).OwningColumn.Name = "txtStatus" & iRuns Then
             cmsTiming.Show(MousePosition.X, MousePosition.Y)
 
             Dim dt As DataTable

@@ -76,9 +76,9 @@ Partial Public Class frmTiming
                 Else
                     Me.dFTPrev = drsRunner(0).Item("numR" & iRuns - 1 & "FT")
                     lblRunTime.Text = clsConvertTime.TTS(Me.dFTPrev, 100, False)
-                    ' In later runs the write is gated on the scoreboard device setting, not on
-                    ' the port being open.
-                    If My.Settings.strDeviceSB <> "Not Used" Then
+                    ' In later runs the write is gated on the scoreboard device setting, and as in
+                    ' run 1 on the port being open.
+                    If My.Settings.strDeviceSB <> "Not Used" AndAlso SbSerialPort.IsOpen Then
                         Me._sbBuffer = Me.sSBStart & ".." & Me.sSBBib.PadLeft(3, Me._paddingChar) & " " & Me.sSBNat.Substring(0, 3) & Me.sSBClass.PadLeft(8)
                         Me._sbBuffer = Me._sbBuffer & Me.sSBName.PadRight(15).Substring(0, 15)
                         Me._sbBuffer = Me._sbBuffer & clsConvertTime.TTS(Me.dFTPrev, 100, False).PadLeft(15)
@@ -384,8 +384,8 @@ Partial Public Class frmTiming
                         frmMain.lblStatusInfo.Text = "[RT]: BIB " & sBib & " not on start " & Me.iRuns & " run"
                         Exit Try
                     End If
-                    ' Always writes the first run's final column, whatever iRuns is.
-                    CalcTiming(drsRunner, "txtR1FT", CInt(sBib), sTime, False)
+                    ' Writes the current run's final column.
+                    CalcTiming(drsRunner, "txtR" & Me.iRuns & "FT", CInt(sBib), sTime, False)
                     SaveTiming()
                     drsRunner(0).EndEdit()
                 Catch ex As Exception

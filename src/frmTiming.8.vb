@@ -142,7 +142,7 @@ Partial Public Class frmTiming
                 ' handshake or parity string leaves the previous setting in place.
                 If My.Settings.strNewLine1 = "vbCr" Then
                     spPort1.NewLine = vbCr
-                ElseIf My.Settings.strNewLine1 = "vbcrLf" Then
+                ElseIf My.Settings.strNewLine1 = "vbCrLf" Then
                     spPort1.NewLine = vbCrLf
                 End If
                 Select Case My.Settings.strHandshake1
@@ -170,10 +170,10 @@ Partial Public Class frmTiming
                 spPort1.StopBits = My.Settings.intStopBits1
                 spPort1.DataBits = My.Settings.intDataBits1
                 spPort1.ReadTimeout = My.Settings.strReadTimeout1
-                ' This menu path opens the port but starts no BeginReadFromStream1, unlike the
-                ' double-click on lblPort1.
+                ' Reading starts after Open, as on the double-click on lblPort1.
                 spPort1.Open()
                 lblPort1.BackColor = Color.PaleGreen
+                BeginReadFromStream1()
             Else
                 spPort1.Close()
                 lblPort1.BackColor = Color.IndianRed
@@ -424,9 +424,9 @@ Partial Public Class frmTiming
         Dim tabTiming As DataTable = _dataSet.Tables("tabCom")
         iBreak += 1
 
-        ' The count must hit intRuntimeBreak exactly. A value below 1 is never reached, so the
-        ' break never ends.
-        If iBreak = My.Settings.intRuntimeBreak Then
+        ' The break ends once the count reaches intRuntimeBreak, also when the setting was lowered
+        ' below it during the break.
+        If iBreak >= My.Settings.intRuntimeBreak Then
             ' The first key of dicRT becomes the current bib. An empty key leaves blnRTStop as it
             ' is.
             sBibCurr = dicRT.Keys(0)
@@ -440,8 +440,10 @@ Partial Public Class frmTiming
                 NpcLabel.Text = drRaceCurr(0)("txtNat")
                 lblClass.Text = drRaceCurr(0)("txtCla")
 
-                ' The scoreboard fields and dFTPrev are only refreshed while the scoreboard port
-                ' is open. Otherwise timTiming keeps the values of the previous competitor.
+                ' The previous run's final time counts with or without the scoreboard; its fields
+                ' are only refreshed while its port is open.
+                dFTPrev = If(iRuns = 1 OrElse IsDBNull(drRaceCurr(0)("numR" & iRuns - 1 & "FT")), 0, drRaceCurr(0)("numR" & iRuns - 1 & "FT"))
+                lblRunTime.Text = clsConvertTime.TTS(dFTPrev, 100, False)
                 If SbSerialPort.IsOpen = True Then
                     sSBBib = sBibCurr
                     sSBName = drRaceCurr(0)("Name")
@@ -465,8 +467,8 @@ Partial Public Class frmTiming
                     Else
                         Try
                             ' The subtraction binds before the concatenation, so run 3 reads
-                            ' "numR2FT". A DBNull there fails the cast, the empty Catch skips this
-                            ' frame, and dFTPrev keeps its old value.
+                            ' "numR2FT". A DBNull there fails the cast and the empty Catch skips
+                            ' this frame.
                             dFTPrev = drRaceCurr(0)("numR" & iRuns - 1 & "FT")
                             lblRunTime.Text = clsConvertTime.TTS(dFTPrev, 100, False)
 
@@ -496,8 +498,8 @@ Partial Public Class frmTiming
     End Sub
 
     Private Sub mnuRuntimeBreak_Leave(sender As Object, e As EventArgs) Handles mnuRuntimeBreak.Leave
-        ' The value is written again on leaving the box, as in TextChanged.
-        My.Settings.intRuntimeBreak = mnuRuntimeBreak.Text
+        ' The value is written again on leaving the box, as in TextChanged, with its fallback.
+        My.Settings.intRuntimeBreak = If(mnuRuntimeBreak.Text = "", "1", mnuRuntimeBreak.Text)
     End Sub
 
     Private Sub mnuRuntimeBreak_TextChanged(sender As Object, e As EventArgs) Handles mnuRuntimeBreak.TextChanged

@@ -145,6 +145,24 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub UpdatedPointsComeFromTheImportListByItsCode()
+        CreateRace()
+        AddCompetitor(1, "GREEN", "W", "LW2", "2ST", 0.9)
+        AddCompetitor(2, "LATE", "W", "LW2", "2ST", 0.9)
+        Execute("UPDATE tabCom SET txtCode = CASE numBIB WHEN 1 THEN 'GBR77' ELSE '999' END")
+        WriteImportList({"GBR77", "GREEN", "Gina", "GBR", "W", "01.01.1998", "LW2", "12,5", "GSW", ""},
+                        {"2001", "KAPPA", "Anna", "SUI", "W", "01.01.1998", "LW2", "30,5", "GSW", ""})
+        Dim comp As frmComp = Open(Of frmComp)(frmMain.enumWindows.Competitors)
+
+        Raise(comp, "mnuUpdatePts_Click", comp, EventArgs.Empty)
+
+        ' A code missing from the list, here the last one, leaves the import list unfiltered.
+        Assert.Equal(2, comp.dgvImport.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        CloseScreen()
+        Assert.Equal({12.5, 999.99}, {Competitor(1)("numPtsAct"), Competitor(2)("numPtsAct")})
+    End Sub
+
+    <Fact>
     Public Sub CupPointsFollowTheSchemeByRank()
         CreateRace()
         For bib As Integer = 1 To 4
@@ -166,8 +184,9 @@ Public Class DataTests
         CreateRace()
         AddCompetitor(1, "A", "W", "LW2", "2ST", 1.0)
         AddCompetitor(2, "B", "W", "LW2", "2ST", 1.0)
+        AddCompetitor(3, "C", "W", "LW2", "2ST", 1.0)
         Execute("UPDATE tabCom SET txtStatus1 = 'OK1', txtStatusT = 'OK1', numT1T = ?, numT1R = numBIB WHERE numBIB = 1", 60.0)
-        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', txtStatusT = 'OK1', numT1T = ?, numT1R = numBIB WHERE numBIB = 2", 63.0)
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', txtStatusT = 'OK1', numT1T = ?, numT1R = numBIB WHERE numBIB > 1", 63.0)
         Dim calc As frmCalculation = Open(Of frmCalculation)(frmMain.enumWindows.Calculation)
         calc.txtFValue.Text = "1010"
 
@@ -176,12 +195,30 @@ Public Class DataTests
 
         Assert.Equal(0.0, Competitor(1)("numPtsRace"))
         Assert.Equal(50.5, Competitor(2)("numPtsRace"))
+        ' Equal times share their rank.
+        Assert.Equal({1, 2, 2}, Sql("SELECT numPCR FROM tabCom ORDER BY numBIB").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub CalculationButtonsFollowTheGenderShownInALaterRun()
+        CreateRace()
+        AddCompetitor(1, "A", "M", "LW2", "2ST", 1.0)
+        Execute("UPDATE tabCom SET txtStatus2 = 'OK2', numT2T = 60")
+        Settings().blnRun2 = True
+        Dim calc As frmCalculation = Open(Of frmCalculation)(frmMain.enumWindows.Calculation)
+        Assert.False(calc.btnRacePointsCalculation.Enabled)
+
+        calc.rbtRM.Checked = True
+        Raise(calc, "rbtRM_Click", calc.rbtRM, EventArgs.Empty)
+
+        Assert.True(calc.btnRacePointsCalculation.Enabled)
+        CloseScreen()
     End Sub
 
     <Fact>
     Public Sub PenaltyComesFromTheBestFinishersAndStarters()
         CreateRace()
-        For bib As Integer = 1 To 6
+        For bib As Integer = 1 To 10
             AddCompetitor(bib, "C" & bib, "W", "LW2", "2ST", 1.0, bib * 10)
         Next
         Execute("UPDATE tabCom SET txtStatus1 = 'OK1', txtStatusT = 'OK1', numT1T = 60 + numBIB, numT1R = numBIB, numPtsRace = 5 * (numBIB - 1), numPCR = numBIB, txtCode = 1000 + numBIB")
@@ -197,6 +234,8 @@ Public Class DataTests
         Assert.True(Settings().blnPenCalcW)
         Assert.True(File.Exists(Path.Combine(ProgramFolder, "Data", "PenaltyCalculationW.xml")))
         Assert.Equal(Format(Settings().dblPenApplW, "0.00"), calc.txtPenaltyApplied.Text)
+        ' Of the ten finishers only the five counted show their race points.
+        Assert.Equal(5, CType(calc.dgvPenCalc.DataSource, DataTable).Select("PointRace IS NOT NULL").Length)
         CloseScreen()
     End Sub
 End Class

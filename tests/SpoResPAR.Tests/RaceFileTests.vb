@@ -141,6 +141,45 @@ Public Class RaceFileTests
     End Sub
 
     <Fact>
+    Public Sub ManualEntryWithNoNameLeftChangesNothing()
+        CreateRace()
+        AddCompetitor(1, "C1", "W", "LW2", "2ST", 0.9)
+        Dim bibs As frmBIBs = Open(Of frmBIBs)(frmMain.enumWindows.BIBs)
+        bibs.txtBIB.Text = "7"
+
+        bibs.btnOK.PerformClick()
+        CloseScreen()
+
+        Assert.Equal("C1", Competitor(1)("txtLstName"))
+    End Sub
+
+    <Fact>
+    Public Sub SecondRunPreparedAgainQualifiesThoseLeftOutBefore()
+        CreateRace()
+        For bib As Integer = 1 To 3
+            AddCompetitor(bib, "C" & bib, "W", "LW2", "2ST", 0.9)
+        Next
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', numT1R = numBIB")
+        Dim bibs As frmBIBs = Open(Of frmBIBs)(frmMain.enumWindows.BIBs)
+        CType(bibs.tabStartOrder2.Parent, TabControl).SelectedTab = bibs.tabStartOrder2
+        bibs.txtCompLimit2.Text = "1"
+        bibs.txtCompReverse2.Text = "1"
+        bibs.btnPrepareRun2.PerformClick()
+        CloseScreen()
+        Assert.Equal("DNQ2", Competitor(3)("txtStatus3"))
+        Execute("UPDATE tabCom SET numR2N = NULL")
+
+        bibs = Open(Of frmBIBs)(frmMain.enumWindows.BIBs)
+        CType(bibs.tabStartOrder2.Parent, TabControl).SelectedTab = bibs.tabStartOrder2
+        bibs.txtCompLimit2.Text = "3"
+        bibs.btnPrepareRun2.PerformClick()
+        CloseScreen()
+
+        Dim rows As DataRow() = Sql("SELECT txtStatus2, txtStatus3, numR2Sort FROM tabCom").Rows.Cast(Of DataRow).ToArray()
+        Assert.All(rows, Sub(r) Assert.Equal({"PRE2", "PRE3", "0"}, {r(0), r(1), r(2).ToString}))
+    End Sub
+
+    <Fact>
     Public Sub DoSqlTellsTheRowsChanged()
         CreateRace()
         AddCompetitor(1, "A", "W", "LW2", "2ST", 0.9)

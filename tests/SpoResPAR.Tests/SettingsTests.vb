@@ -28,4 +28,18 @@ Public Class SettingsTests
         Assert.Equal("True", Database.getSysPara("blnRun2"))
         Assert.Equal("Hans Muster", Sql("SELECT txtCourseSetter FROM tabRns WHERE RunID = 2").Rows(0)(0))
     End Sub
+
+    <Fact>
+    Public Sub SystemParametersAreReadBackWholeAndAMissingOneIsEmpty()
+        CreateRace()
+        Settings().dblPenCalculationM = 12.5
+        clsGeneral.SaveSysPara()
+        Settings().dblPenCalculationM = 0
+
+        clsGeneral.LoadSysPara()
+
+        Assert.Equal(12.5, Settings().dblPenCalculationM)
+        Assert.Equal("", Database.getSysPara("strNoSuchParameter"))
+        Assert.Equal("", Database.getRaceData("txtLstName", "tabCom", "CompID", "999"))
+    End Sub
 End Class
