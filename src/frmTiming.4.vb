@@ -32,9 +32,9 @@ Partial Public Class frmTiming
             lblName.Text = rwStatus(0)("Name")
             NpcLabel.Text = rwStatus(0)("txtNat")
             lblClass.Text = rwStatus(0)("txtCla")
-            ' The previous run's final time shows with or without the scoreboard.
+            ' The run time goes on from the previous run's final time, with or without the
+            ' scoreboard.
             dFTPrev = If(iRuns = 1 OrElse IsDBNull(rwStatus(0)("numR" & iRuns - 1 & "FT")), 0, rwStatus(0)("numR" & iRuns - 1 & "FT"))
-            lblRunTime.Text = clK.TTS(dFTPrev, 100, False)
 
             If SbSerialPort.IsOpen Then
                 sSBBib = sBibCurr
@@ -93,9 +93,9 @@ Partial Public Class frmTiming
             lblName.Text = rwStatus(0)("Name")
             NpcLabel.Text = rwStatus(0)("txtNat")
             lblClass.Text = rwStatus(0)("txtCla")
-            ' The previous run's final time shows with or without the scoreboard.
+            ' The run time goes on from the previous run's final time, with or without the
+            ' scoreboard.
             dFTPrev = If(iRuns = 1 OrElse IsDBNull(rwStatus(0)("numR" & iRuns - 1 & "FT")), 0, rwStatus(0)("numR" & iRuns - 1 & "FT"))
-            lblRunTime.Text = clK.TTS(dFTPrev, 100, False)
 
             If SbSerialPort.IsOpen Then
                 sSBBib = sBibCurr

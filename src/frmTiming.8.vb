@@ -440,10 +440,9 @@ Partial Public Class frmTiming
                 NpcLabel.Text = drRaceCurr(0)("txtNat")
                 lblClass.Text = drRaceCurr(0)("txtCla")
 
-                ' The previous run's final time counts with or without the scoreboard; its fields
-                ' are only refreshed while its port is open.
+                ' The run time goes on from the previous run's final time, with or without the
+                ' scoreboard, whose fields are only refreshed while its port is open.
                 dFTPrev = If(iRuns = 1 OrElse IsDBNull(drRaceCurr(0)("numR" & iRuns - 1 & "FT")), 0, drRaceCurr(0)("numR" & iRuns - 1 & "FT"))
-                lblRunTime.Text = clsConvertTime.TTS(dFTPrev, 100, False)
                 If SbSerialPort.IsOpen = True Then
                     sSBBib = sBibCurr
                     sSBName = drRaceCurr(0)("Name")

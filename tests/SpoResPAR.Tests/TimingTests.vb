@@ -220,7 +220,7 @@ Public Class TimingTests
         For bib As Integer = 1 To 3
             AddCompetitor(bib, "C" & bib, "W", "LW2", "2ST", 1.0)
         Next
-        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', numR1FT = 60 + numBIB, numT1T = 60 + numBIB, numR2N = numBIB")
+        Execute("UPDATE tabCom SET txtStatus1 = 'OK1', numR1FT = 60 + 10 * numBIB, numT1T = 60 + 10 * numBIB, numR2N = numBIB")
         Settings().intRun = 2
         Settings().strT1C0 = "START"
         Settings().strT1C1 = "FIN"
@@ -231,29 +231,33 @@ Public Class TimingTests
         Raise(timing, "mnuRuntimeBreak_Leave", timing.mnuRuntimeBreak, EventArgs.Empty)
         Assert.Equal(1, Settings().intRuntimeBreak)
 
-        ' A double-click on the row header picks the competitor, with the first run's time.
+        ' A double-click on the row header picks the competitor too.
         Raise(timing, "dgvStartlist_CellDoubleClick", timing.dgvStartlist, New DataGridViewCellEventArgs(-1, 0))
-        Assert.Equal({"1", "1:01.00"}, {timing.BibLabel.Text, timing.lblRunTime.Text})
+        Assert.Equal("1", timing.BibLabel.Text)
 
-        ' Three lines in one read all start their competitor.
+        ' Three lines in one read all start their competitor. With no scoreboard port open, the
+        ' run time goes on from the first run's time (m.ss).
         Line(timing, " 0001 C0  10:00:00.0000 00" & vbCr & " 0002 C0  10:00:01.0000 00" & vbCr & " 0003 C0  10:00:02.0000 00" & vbCr)
         Assert.Equal({"START2", "START2", "START2"}, table.Select("", "numBIB").Select(Function(r) r("txtStatus2")))
+        Assert.Equal("1.10", RunTime(timing))
         Line(timing, " 0001 RT  00:01:02.3400 00" & vbCr)
         Raise(timing, "timBreak_Tick", timing.timBreak, EventArgs.Empty)
-        Assert.Equal({"2", "1:02.00"}, {timing.BibLabel.Text, timing.lblRunTime.Text})
-
-        ' With no scoreboard port open, a forced number still lets the run time go on.
+        Assert.Equal({"2", "1.20"}, {timing.BibLabel.Text, RunTime(timing)})
         Line(timing, " 0002 RT  00:01:03.0000 00" & vbCr & "n0003" & vbCr)
-        Raise(timing, "timTiming_Tick", timing.timTiming, EventArgs.Empty)
-        Assert.Equal("1.03", timing.lblRunTime.Text)
+        Assert.Equal("1.30", RunTime(timing))
 
         Line(timing, " 0003 MT  00:01:05.0000 00" & vbCr)
         CloseScreen()
-        Assert.Equal({63.0, 65.0}, {Competitor(3)("numR1FT"), Competitor(3)("numR2FT")})
+        Assert.Equal({90.0, 65.0}, {Competitor(3)("numR1FT"), Competitor(3)("numR2FT")})
         Assert.Equal("OK2", Competitor(1)("txtStatus2"))
     End Sub
 
     Private Sub Line(timing As frmTiming, lines As String)
         Raise(timing, "BytesReceived1", CObj(Text.Encoding.ASCII.GetBytes(lines)))
     End Sub
+
+    Private Function RunTime(timing As frmTiming) As String
+        Raise(timing, "timTiming_Tick", timing.timTiming, EventArgs.Empty)
+        Return timing.lblRunTime.Text
+    End Function
 End Class
