@@ -933,10 +933,6 @@ Public Class frmCalculation
             'DataView from the table (in the dataset) 
             dvPenCalc = New DataView(dtPenCalc)
 
-            ' Upper bound for blanking the finish rows beyond the counted five. It is lowered to
-            ' the number of top-10 finishers when there are fewer than nine.
-            Dim iCntRows As Integer = 9
-
             ' This counts the whole start list of this gender, whatever the status. Fewer than 3
             ' means no penalty at all, only the reason code SL<3.
             If dvPenCalc.Count < 3 Then
@@ -1034,10 +1030,6 @@ Public Class frmCalculation
                         ' written by CalcRacePts, so race points for this gender must be
                         ' calculated before the penalty.
                         dvPenCalc.Sort = "numPCR"
-
-                        If dvPenCalc.Count < 9 Then
-                            iCntRows = dvPenCalc.Count
-                        End If
 
                         For i As Integer = 0 To dvPenCalc.Count - 1
                             drPenCalc = dtCalc.Rows.Add()
