@@ -203,7 +203,7 @@ Public Class frmExport
             Database.objConnRAC.Close()
         End Try
     End Sub
-    Private Shared Function Quotevalue(ByVal value As String) As String
+    Private Shared Function QuoteValue(ByVal value As String) As String
         ' Wraps the value in quotes and doubles any inner quotes. For example, a"b becomes "a""b".
         Return String.Concat("""", value.Replace("""", """"""), """")
     End Function
@@ -223,7 +223,7 @@ Public Class frmExport
         Public Shared Sub WriteDataTable(ByVal sourceTable As DataTable, ByVal writer As TextWriter, ByVal includeHeaders As Boolean)
             Dim items As IEnumerable(Of String)
             If includeHeaders Then
-                items = sourceTable.Columns.OfType(Of DataColumn).Select(Function(column) Quotevalue(column.ColumnName))
+                items = sourceTable.Columns.OfType(Of DataColumn).Select(Function(column) QuoteValue(column.ColumnName))
                 ' The fields are separated by semicolons, not commas.
                 writer.WriteLine(String.Join(";", items))
             End If
@@ -232,7 +232,7 @@ Public Class frmExport
 
             For Each row As DataRow In sourceTable.Rows
                 ' DBNull.ToString() is empty, so null fields are written as "".
-                items = row.ItemArray.Select(Function(obj) Quotevalue(obj.ToString()))
+                items = row.ItemArray.Select(Function(obj) QuoteValue(obj.ToString()))
                 writer.WriteLine(String.Join(";", items))
             Next
 

@@ -36,8 +36,8 @@ Partial Class frmResultList
         Me.LabelEngine = New combit.ListLabel22.ListLabel(Me.components)
         Me.llpcPrintResultList = New combit.ListLabel22.ListLabelPreviewControl(Me.components)
         Me.grbGender = New System.Windows.Forms.GroupBox()
-        Me.MaleOption = New System.Windows.Forms.RadioButton()
-        Me.FemaleOption = New System.Windows.Forms.RadioButton()
+        Me.rbtM = New System.Windows.Forms.RadioButton()
+        Me.rbtW = New System.Windows.Forms.RadioButton()
         Me.rbtAll = New System.Windows.Forms.RadioButton()
         Me.btnRLRealTime1 = New System.Windows.Forms.Button()
         Me.btnRLRealTime2 = New System.Windows.Forms.Button()
@@ -232,8 +232,8 @@ Partial Class frmResultList
         '
         'grbGender
         '
-        Me.grbGender.Controls.Add(Me.MaleOption)
-        Me.grbGender.Controls.Add(Me.FemaleOption)
+        Me.grbGender.Controls.Add(Me.rbtM)
+        Me.grbGender.Controls.Add(Me.rbtW)
         Me.grbGender.Controls.Add(Me.rbtAll)
         Me.grbGender.Location = New System.Drawing.Point(4, 29)
         Me.grbGender.Name = "grbGender"
@@ -241,25 +241,25 @@ Partial Class frmResultList
         Me.grbGender.TabIndex = 37
         Me.grbGender.TabStop = False
         '
-        'MaleOption
+        'rbtM
         '
-        Me.MaleOption.AutoSize = True
-        Me.MaleOption.Location = New System.Drawing.Point(92, 9)
-        Me.MaleOption.Name = "MaleOption"
-        Me.MaleOption.Size = New System.Drawing.Size(34, 17)
-        Me.MaleOption.TabIndex = 2
-        Me.MaleOption.Text = "M"
-        Me.MaleOption.UseVisualStyleBackColor = True
+        Me.rbtM.AutoSize = True
+        Me.rbtM.Location = New System.Drawing.Point(92, 9)
+        Me.rbtM.Name = "rbtM"
+        Me.rbtM.Size = New System.Drawing.Size(34, 17)
+        Me.rbtM.TabIndex = 2
+        Me.rbtM.Text = "M"
+        Me.rbtM.UseVisualStyleBackColor = True
         '
-        'FemaleOption
+        'rbtW
         '
-        Me.FemaleOption.AutoSize = True
-        Me.FemaleOption.Location = New System.Drawing.Point(50, 9)
-        Me.FemaleOption.Name = "FemaleOption"
-        Me.FemaleOption.Size = New System.Drawing.Size(36, 17)
-        Me.FemaleOption.TabIndex = 1
-        Me.FemaleOption.Text = "W"
-        Me.FemaleOption.UseVisualStyleBackColor = True
+        Me.rbtW.AutoSize = True
+        Me.rbtW.Location = New System.Drawing.Point(50, 9)
+        Me.rbtW.Name = "rbtW"
+        Me.rbtW.Size = New System.Drawing.Size(36, 17)
+        Me.rbtW.TabIndex = 1
+        Me.rbtW.Text = "W"
+        Me.rbtW.UseVisualStyleBackColor = True
         '
         'rbtAll
         '
@@ -339,8 +339,8 @@ Partial Class frmResultList
     Friend WithEvents LabelEngine As combit.ListLabel22.ListLabel
     Friend WithEvents llpcPrintResultList As combit.ListLabel22.ListLabelPreviewControl
     Friend WithEvents grbGender As GroupBox
-    Friend WithEvents MaleOption As RadioButton
-    Friend WithEvents FemaleOption As RadioButton
+    Friend WithEvents rbtM As RadioButton
+    Friend WithEvents rbtW As RadioButton
     Friend WithEvents rbtAll As RadioButton
     Friend WithEvents btnRLRealTime1 As Button
     Friend WithEvents btnRLRealTime2 As Button

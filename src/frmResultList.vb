@@ -29,7 +29,7 @@ Public Class frmResultList
 
         ' The selected gender picks the penalty set. The M and W branches share FValue, ZValue and
         ' Adder, but take the gender-specific best-five, race points and penalty values.
-        If MaleOption.Checked = True Then
+        If rbtM.Checked = True Then
             LabelEngine.Variables.Add("PenaltyCalculation.FValue", My.Settings.dblFValue)
             LabelEngine.Variables.Add("PenaltyCalculation.ZValue", My.Settings.dblZValue)
             LabelEngine.Variables.Add("PenaltyCalculation.Adder", My.Settings.dblAdder)
@@ -47,7 +47,7 @@ Public Class frmResultList
             ' "M" and "W" are the same codes the competitor queries compare against txtSex.
             LabelEngine.Variables.Add("PenaltyCalculation.Gender", "M")
             LabelEngine.Variables.Add("PenaltyCalculation.PenaltyMax", My.Settings.strPenaltyMaxM)
-        ElseIf FemaleOption.Checked = True Then
+        ElseIf rbtW.Checked = True Then
             LabelEngine.Variables.Add("PenaltyCalculation.FValue", My.Settings.dblFValue)
             LabelEngine.Variables.Add("PenaltyCalculation.ZValue", My.Settings.dblZValue)
             LabelEngine.Variables.Add("PenaltyCalculation.Adder", My.Settings.dblAdder)
@@ -172,7 +172,7 @@ Public Class frmResultList
             SQL = "SELECT * FROM tabCom WHERE txtStatusT = 'DSQ2'"
             tbl = Database.getDatas(SQL, Conn)
             LabelEngine.Variables.Add("SpoRes.Competitors.DSQ2", tbl.Rows.Count)
-        ElseIf FemaleOption.Checked = True Then
+        ElseIf rbtW.Checked = True Then
             ' Same counts as the All branch, limited to txtSex = 'W'.
             tbl = Database.getDatas("SELECT * FROM tabCom WHERE txtSex = 'W'", Conn)
             LabelEngine.Variables.Add("SpoRes.Competitors.CompCount", tbl.Rows.Count)
@@ -207,7 +207,7 @@ Public Class frmResultList
             SQL = "SELECT * FROM tabCom WHERE txtStatusT = 'DSQ2' AND txtSex = 'W'"
             tbl = Database.getDatas(SQL, Conn)
             LabelEngine.Variables.Add("SpoRes.Competitors.DSQ2", tbl.Rows.Count)
-        ElseIf MaleOption.Checked = True Then
+        ElseIf rbtM.Checked = True Then
             ' Same counts as the All branch, limited to txtSex = 'M'.
             tbl = Database.getDatas("SELECT * FROM tabCom WHERE txtSex = 'M'", Conn)
             LabelEngine.Variables.Add("SpoRes.Competitors.CompCount", tbl.Rows.Count)
@@ -252,9 +252,9 @@ Public Class frmResultList
             ' txtSex descending ('W' sorts before 'M'), then category, run rank and finally bib
             ' from high to low.
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtStatus1 <> 'PRE1' AND txtStatus1 <> 'START1' ORDER BY numR1Sort, txtSex DESC, txtCat, numT1R, numBIB DESC")
-        ElseIf FemaleOption.Checked = True Then
+        ElseIf rbtW.Checked = True Then
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'W' AND txtStatus1 <> 'PRE1' AND txtStatus1 <> 'START1' ORDER BY numR1Sort, txtSex DESC, txtCat, numT1R, numBIB DESC")
-        ElseIf MaleOption.Checked = True Then
+        ElseIf rbtM.Checked = True Then
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'M' AND txtStatus1 <> 'PRE1' AND txtStatus1 <> 'START1' ORDER BY numR1Sort, txtSex DESC, txtCat, numT1R, numBIB DESC")
         End If
 
@@ -290,9 +290,9 @@ Public Class frmResultList
         If rbtAll.Checked = True Then
             ' Same filter and order as run 1, using the run 2 status, sort and rank columns.
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtStatus2 <> 'PRE2' AND txtStatus2 <> 'START2' ORDER BY numR2Sort, txtSex DESC, txtCat, numT2R, numBIB DESC")
-        ElseIf FemaleOption.Checked = True Then
+        ElseIf rbtW.Checked = True Then
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'W' AND txtStatus2 <> 'PRE2' AND txtStatus2 <> 'START2' ORDER BY numR2Sort, txtSex DESC, txtCat, numT2R, numBIB DESC")
-        ElseIf MaleOption.Checked = True Then
+        ElseIf rbtM.Checked = True Then
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'M' AND txtStatus2 <> 'PRE2' AND txtStatus2 <> 'START2' ORDER BY numR2Sort, txtSex DESC, txtCat, numT2R, numBIB DESC")
         End If
 
@@ -338,9 +338,9 @@ Public Class frmResultList
             ' through the Off2 layout.
             If rbtAll.Checked = True Then
                 LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtStatus2 <> 'PRE2' AND txtStatus2 <> 'START2' ORDER BY numR2Sort, txtSex DESC, txtCat, numT2R, numBIB DESC")
-            ElseIf FemaleOption.Checked = True Then
+            ElseIf rbtW.Checked = True Then
                 LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'W' AND txtStatus2 <> 'PRE2' AND txtStatus2 <> 'START2' ORDER BY numR2Sort, txtSex DESC, txtCat, numT2R, numBIB DESC")
-            ElseIf MaleOption.Checked = True Then
+            ElseIf rbtM.Checked = True Then
                 LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'M' AND txtStatus2 <> 'PRE2' AND txtStatus2 <> 'START2' ORDER BY numR2Sort, txtSex DESC, txtCat, numT2R, numBIB DESC")
             End If
 
@@ -359,9 +359,9 @@ Public Class frmResultList
             ' Otherwise the official list is built from run 1 data and the Off1 layout.
             If rbtAll.Checked = True Then
                 LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtStatus1 <> 'PRE1' AND txtStatus1 <> 'START1' ORDER BY numR1Sort, txtSex DESC, txtCat, numT1R, numBIB DESC")
-            ElseIf FemaleOption.Checked = True Then
+            ElseIf rbtW.Checked = True Then
                 LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'W' AND txtStatus1 <> 'PRE1' AND txtStatus1 <> 'START1' ORDER BY numR1Sort, txtSex DESC, txtCat, numT1R, numBIB DESC")
-            ElseIf MaleOption.Checked = True Then
+            ElseIf rbtM.Checked = True Then
                 LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'M' AND txtStatus1 <> 'PRE1' AND txtStatus1 <> 'START1' ORDER BY numR1Sort, txtSex DESC, txtCat, numT1R, numBIB DESC")
             End If
 
@@ -396,7 +396,7 @@ Public Class frmResultList
         If rbtAll.Checked = True Then
             MessageBox.Show("Please select a gender from which you want to print the Penalty-Calculation!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            If MaleOption.Checked = True Then
+            If rbtM.Checked = True Then
                 Gender = "M"
                 ' Both the settings flag and the XML file must be present. Either one missing
                 ' stops here with an error.
@@ -404,7 +404,7 @@ Public Class frmResultList
                     MessageBox.Show("There is NO Men-Penalty calculated!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If
-            ElseIf FemaleOption.Checked = True Then
+            ElseIf rbtW.Checked = True Then
                 Gender = "W"
                 If My.Settings.blnPenCalcW = False Or File.Exists(Application.StartupPath & "\Data\" & "PenaltyCalculation" & Gender & ".xml") = False Then
                     MessageBox.Show("There is NO Women-Penalty calculated!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -451,14 +451,14 @@ Public Class frmResultList
     End Sub
 
 
-    Private Sub BtnRLRealTime1_Click(sender As Object, e As EventArgs) Handles btnRLRealTime1.Click
+    Private Sub btnRLRealTime1_Click(sender As Object, e As EventArgs) Handles btnRLRealTime1.Click
         If rbtAll.Checked = True Then
             ' The real-time list shows only competitors with status OK1, fastest first by
             ' numR1FTr.
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtStatus1 = 'OK1' ORDER BY numR1FTr")
-        ElseIf FemaleOption.Checked = True Then
+        ElseIf rbtW.Checked = True Then
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'W' AND txtStatus1 = 'OK1' ORDER BY numR1FTr")
-        ElseIf MaleOption.Checked = True Then
+        ElseIf rbtM.Checked = True Then
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'M' AND txtStatus1 = 'OK1' ORDER BY numR1FTr")
         End If
 
@@ -479,9 +479,9 @@ Public Class frmResultList
         If rbtAll.Checked = True Then
             ' Same as the run 1 real-time list, using OK2 and numR2FTr.
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtStatus2 = 'OK2' ORDER BY numR2FTr")
-        ElseIf FemaleOption.Checked = True Then
+        ElseIf rbtW.Checked = True Then
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'W' AND txtStatus2 = 'OK2' ORDER BY numR2FTr")
-        ElseIf MaleOption.Checked = True Then
+        ElseIf rbtM.Checked = True Then
             LabelEngine.DataSource = GetLLSource("SELECT *, [txtLstName] & ' ' & [txtFstName] AS Name FROM tabCom WHERE txtSex = 'M' AND txtStatus2 = 'OK2' ORDER BY numR2FTr")
         End If
 

@@ -49,9 +49,9 @@ Partial Public Class frmTiming
                 drsRunner = dtRunner.Select("numBIB = " & CInt(sBib))
                 Me.dFact = drsRunner(0).Item("numFact")
 
-                BibLabel.Text = Me.sBibCurr
+                lblBIB.Text = Me.sBibCurr
                 lblName.Text = drsRunner(0).Item("Name")
-                NpcLabel.Text = drsRunner(0).Item("txtNat")
+                lblNPC.Text = drsRunner(0).Item("txtNat")
                 lblClass.Text = drsRunner(0).Item("txtCla")
 
                 Me.sSBBib = Me.sBibCurr
@@ -63,7 +63,7 @@ Partial Public Class frmTiming
                 If Me.iRuns = 1 Then
                     Me.dFTPrev = 0
                     lblRunTime.Text = "00.00"
-                    If SbSerialPort.IsOpen = True Then
+                    If spSB.IsOpen = True Then
                         ' Substring(0, 3) needs a nation of at least three characters, and a
                         ' shorter one throws into the outer catch. The name is padded or cut to
                         ' exactly 15 characters.
@@ -71,19 +71,19 @@ Partial Public Class frmTiming
                         Me._sbBuffer = Me._sbBuffer & Me.sSBName.PadRight(15).Substring(0, 15)
                         Me._sbBuffer = Me._sbBuffer & "00.00".PadLeft(15)
                         Me._sbBuffer = Me._sbBuffer & Me.sSBEnd
-                        Me.SbSerialPort.Write(Me._sbBuffer)
+                        Me.spSB.Write(Me._sbBuffer)
                     End If
                 Else
                     Me.dFTPrev = drsRunner(0).Item("numR" & iRuns - 1 & "FT")
                     lblRunTime.Text = clsConvertTime.TTS(Me.dFTPrev, 100, False)
                     ' In later runs the write is gated on the scoreboard device setting, and as in
                     ' run 1 on the port being open.
-                    If My.Settings.strDeviceSB <> "Not Used" AndAlso SbSerialPort.IsOpen Then
+                    If My.Settings.strDeviceSB <> "Not Used" AndAlso spSB.IsOpen Then
                         Me._sbBuffer = Me.sSBStart & ".." & Me.sSBBib.PadLeft(3, Me._paddingChar) & " " & Me.sSBNat.Substring(0, 3) & Me.sSBClass.PadLeft(8)
                         Me._sbBuffer = Me._sbBuffer & Me.sSBName.PadRight(15).Substring(0, 15)
                         Me._sbBuffer = Me._sbBuffer & clsConvertTime.TTS(Me.dFTPrev, 100, False).PadLeft(15)
                         Me._sbBuffer = Me._sbBuffer & Me.sSBEnd
-                        Me.SbSerialPort.Write(Me._sbBuffer)
+                        Me.spSB.Write(Me._sbBuffer)
                     End If
                 End If
                 ' Cleared here and set True on a finish at a FIN port.
@@ -323,7 +323,7 @@ Partial Public Class frmTiming
                     Me.blnRTStop = True
                     Me.dicRT.Remove(sBib)
                     lblRunTime.Text = drsRunner(0).Item("txtT" & Me.iRuns & "T")
-                    If Me.SbSerialPort.IsOpen = True Then
+                    If Me.spSB.IsOpen = True Then
                         ' The scoreboard fields come from the last "n" (forced number) message,
                         ' not from sBib, so this frame shows whichever racer was last forced, even
                         ' when another bib finishes.
@@ -334,7 +334,7 @@ Partial Public Class frmTiming
                         ' truncates, so a longer rank or time widens the frame.
                         _sbBuffer = _sbBuffer & "Rk:" & CStr(drsRunner(0).Item("numT" & Me.iRuns & "R")).PadLeft(3) & drsRunner(0).Item("txtT" & Me.iRuns & "T").PadLeft(9)
                         Me._sbBuffer = Me._sbBuffer & Me.sSBEnd
-                        Me.SbSerialPort.Write(Me._sbBuffer)
+                        Me.spSB.Write(Me._sbBuffer)
                     End If
                     ' The finished-list filter is changed only when the category differs, so
                     ' consecutive finishers of one category do not reset it. The filter value is

@@ -28,15 +28,15 @@ Partial Public Class frmTiming
 
             dFact = CDbl(rwStatus(0)("numFact"))
 
-            BibLabel.Text = sBibCurr
+            lblBIB.Text = sBibCurr
             lblName.Text = rwStatus(0)("Name")
-            NpcLabel.Text = rwStatus(0)("txtNat")
+            lblNPC.Text = rwStatus(0)("txtNat")
             lblClass.Text = rwStatus(0)("txtCla")
             ' The run time goes on from the previous run's final time, with or without the
             ' scoreboard.
             dFTPrev = If(iRuns = 1 OrElse IsDBNull(rwStatus(0)("numR" & iRuns - 1 & "FT")), 0, rwStatus(0)("numR" & iRuns - 1 & "FT"))
 
-            If SbSerialPort.IsOpen Then
+            If spSB.IsOpen Then
                 sSBBib = sBibCurr
                 sSBName = rwStatus(0)("Name")
                 sSBNat = rwStatus(0)("txtNat")
@@ -56,7 +56,7 @@ Partial Public Class frmTiming
                     _sbBuffer = _sbBuffer & sSBName.PadRight(15).Substring(0, 15)
                     _sbBuffer = _sbBuffer & "00.00".PadLeft(15)
                     _sbBuffer = _sbBuffer & sSBEnd
-                    SbSerialPort.Write(_sbBuffer)
+                    spSB.Write(_sbBuffer)
                 Else
                     dFTPrev = rwStatus(0)("numR" & iRuns - 1 & "FT")
                     lblRunTime.Text = clK.TTS(dFTPrev, 100, False)
@@ -64,7 +64,7 @@ Partial Public Class frmTiming
                     _sbBuffer = _sbBuffer & sSBName.PadRight(15).Substring(0, 15)
                     _sbBuffer = _sbBuffer & clK.TTS(dFTPrev, 100, False).PadLeft(15)
                     _sbBuffer = _sbBuffer & sSBEnd
-                    SbSerialPort.Write(_sbBuffer)
+                    spSB.Write(_sbBuffer)
                 End If
             End If
 
@@ -89,15 +89,15 @@ Partial Public Class frmTiming
 
             dFact = CDbl(rwStatus(0)("numFact"))
 
-            BibLabel.Text = sBibCurr
+            lblBIB.Text = sBibCurr
             lblName.Text = rwStatus(0)("Name")
-            NpcLabel.Text = rwStatus(0)("txtNat")
+            lblNPC.Text = rwStatus(0)("txtNat")
             lblClass.Text = rwStatus(0)("txtCla")
             ' The run time goes on from the previous run's final time, with or without the
             ' scoreboard.
             dFTPrev = If(iRuns = 1 OrElse IsDBNull(rwStatus(0)("numR" & iRuns - 1 & "FT")), 0, rwStatus(0)("numR" & iRuns - 1 & "FT"))
 
-            If SbSerialPort.IsOpen Then
+            If spSB.IsOpen Then
                 sSBBib = sBibCurr
                 sSBName = rwStatus(0)("Name")
                 sSBNat = rwStatus(0)("txtNat")
@@ -110,7 +110,7 @@ Partial Public Class frmTiming
                     _sbBuffer = _sbBuffer & sSBName.PadRight(15).Substring(0, 15)
                     _sbBuffer = _sbBuffer & "00.00".PadLeft(15)
                     _sbBuffer = _sbBuffer & sSBEnd
-                    SbSerialPort.Write(_sbBuffer)
+                    spSB.Write(_sbBuffer)
                 Else
                     dFTPrev = rwStatus(0)("numR" & iRuns - 1 & "FT")
                     lblRunTime.Text = clK.TTS(dFTPrev, 100, False)
@@ -118,7 +118,7 @@ Partial Public Class frmTiming
                     _sbBuffer = _sbBuffer & sSBName.PadRight(15).Substring(0, 15)
                     _sbBuffer = _sbBuffer & clK.TTS(dFTPrev, 100, False).PadLeft(15)
                     _sbBuffer = _sbBuffer & sSBEnd
-                    SbSerialPort.Write(_sbBuffer)
+                    spSB.Write(_sbBuffer)
                 End If
             End If
 

@@ -209,26 +209,26 @@ Partial Public Class frmTiming
 
 #Region "Shortcuts"
 
-    Private Sub lblSB_DoubleClick(sender As Object, e As EventArgs) Handles SbLabel.DoubleClick
+    Private Sub lblSB_DoubleClick(sender As Object, e As EventArgs) Handles lblSB.DoubleClick
         'SBoard COM einschalten/ausschalten
 
-        If Not SbSerialPort.IsOpen Then
+        If Not spSB.IsOpen Then
             ' This handler has no Try, so a failing Open is raised out of it.
-            SbSerialPort.PortName = My.Settings.strComSB
+            spSB.PortName = My.Settings.strComSB
             ' The scoreboard is fixed at 9600 baud, 8 data bits, no parity, one stop bit.
-            SbSerialPort.BaudRate = 9600
-            SbSerialPort.NewLine = vbCr
-            SbSerialPort.Handshake = IO.Ports.Handshake.None
-            SbSerialPort.Parity = IO.Ports.Parity.None
-            SbSerialPort.StopBits = IO.Ports.StopBits.One
-            SbSerialPort.DataBits = 8
-            SbSerialPort.ReadTimeout = -1
-            SbSerialPort.Open()
-            SbLabel.BackColor = Color.PaleGreen
+            spSB.BaudRate = 9600
+            spSB.NewLine = vbCr
+            spSB.Handshake = IO.Ports.Handshake.None
+            spSB.Parity = IO.Ports.Parity.None
+            spSB.StopBits = IO.Ports.StopBits.One
+            spSB.DataBits = 8
+            spSB.ReadTimeout = -1
+            spSB.Open()
+            lblSB.BackColor = Color.PaleGreen
 
         Else
-            SbSerialPort.Close()
-            SbLabel.BackColor = Color.IndianRed
+            spSB.Close()
+            lblSB.BackColor = Color.IndianRed
         End If
     End Sub
 
@@ -408,7 +408,7 @@ Partial Public Class frmTiming
                     _sbBuffer = _sbBuffer & dtNow.ToString("m.ss").PadLeft(15)
                     _sbBuffer = _sbBuffer & sSBEnd
                     ' Write adds no NewLine, so sSBEnd is the only frame terminator.
-                    SbSerialPort.Write(_sbBuffer)
+                    spSB.Write(_sbBuffer)
 
                     _index += 1
                 Else
@@ -435,15 +435,15 @@ Partial Public Class frmTiming
                 ' 0 is read without a check.
                 Dim drRaceCurr As DataRow() = tabTiming.Select("numBIB = " & CInt(sBibCurr))
                 dFact = drRaceCurr(0)("numFact")
-                BibLabel.Text = sBibCurr
+                lblBIB.Text = sBibCurr
                 lblName.Text = drRaceCurr(0)("Name")
-                NpcLabel.Text = drRaceCurr(0)("txtNat")
+                lblNPC.Text = drRaceCurr(0)("txtNat")
                 lblClass.Text = drRaceCurr(0)("txtCla")
 
                 ' The run time goes on from the previous run's final time, with or without the
                 ' scoreboard, whose fields are only refreshed while its port is open.
                 dFTPrev = If(iRuns = 1 OrElse IsDBNull(drRaceCurr(0)("numR" & iRuns - 1 & "FT")), 0, drRaceCurr(0)("numR" & iRuns - 1 & "FT"))
-                If SbSerialPort.IsOpen = True Then
+                If spSB.IsOpen = True Then
                     sSBBib = sBibCurr
                     sSBName = drRaceCurr(0)("Name")
                     sSBNat = drRaceCurr(0)("txtNat")
@@ -461,7 +461,7 @@ Partial Public Class frmTiming
                         _sbBuffer = _sbBuffer & sSBName.PadRight(15).Substring(0, 15)
                         _sbBuffer = _sbBuffer & "00.00".PadLeft(15)
                         _sbBuffer = _sbBuffer & sSBEnd
-                        SbSerialPort.Write(_sbBuffer)
+                        spSB.Write(_sbBuffer)
 
                     Else
                         Try
@@ -477,7 +477,7 @@ Partial Public Class frmTiming
                             _sbBuffer = _sbBuffer & sSBName.PadRight(15).Substring(0, 15)
                             _sbBuffer = _sbBuffer & clsConvertTime.TTS(dFTPrev, 100, False).PadLeft(15)
                             _sbBuffer = _sbBuffer & sSBEnd
-                            SbSerialPort.Write(_sbBuffer)
+                            spSB.Write(_sbBuffer)
 
                         Catch
 

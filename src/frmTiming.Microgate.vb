@@ -137,13 +137,13 @@ Partial Public Class frmTiming
                                 timBreak.Start()
 
                                 'Port offen? sonst Exeption
-                                If SbSerialPort.IsOpen Then
+                                If spSB.IsOpen Then
                                     sBibCurr = dicRT.Keys.ElementAtOrDefault(0)
                                     _sbBuffer = sSBStart & ".." & sSBBib.PadLeft(3, _paddingChar) & " " & sSBNat.Substring(0, 3) & sSBClass.PadLeft(8)
                                     _sbBuffer = _sbBuffer & sSBName.PadRight(15).Substring(0, 15)
                                     _sbBuffer = _sbBuffer & "Rk:" & CStr(row(0)("numT" & iRuns & "R")).PadLeft(3) & row(0)("txtT" & iRuns & "T").PadLeft(9)
                                     _sbBuffer = _sbBuffer & sSBEnd
-                                    SbSerialPort.Write(_sbBuffer)
+                                    spSB.Write(_sbBuffer)
                                 End If
 
                                 If _category <> row(0)("txtCat") Then

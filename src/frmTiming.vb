@@ -11,11 +11,11 @@ Partial Public Class frmTiming
     Friend WithEvents dgvCurrent As DataGridView
     Friend WithEvents lblRunTime As Label
     Friend WithEvents lblClass As Label
-    Friend WithEvents NpcLabel As Label
+    Friend WithEvents lblNPC As Label
     Friend WithEvents lblName As Label
-    Friend WithEvents BibLabel As Label
-    Friend WithEvents SbLabel As Label
-    Friend WithEvents SbSerialPort As IO.Ports.SerialPort
+    Friend WithEvents lblBIB As Label
+    Friend WithEvents lblSB As Label
+    Friend WithEvents spSB As IO.Ports.SerialPort
     Friend WithEvents timBreak As Timer
     Friend WithEvents mnuRuntimeBreak As ToolStripTextBox
 
@@ -43,11 +43,11 @@ Partial Public Class frmTiming
     Dim _category As String = ""
 
     'Split Time SplitBox
-    Dim _timerColumn0 As String = My.Settings.strT1C0
-    Dim _timerColumn1 As String = My.Settings.strT1C1
-    Dim _timerColumn2 As String = My.Settings.strT1C2
-    Public _timerColumn3 As String = My.Settings.strT1C3
-    Public _timerColumn4 As String = My.Settings.strT1C4
+    Dim sT1C0 As String = My.Settings.strT1C0
+    Dim sT1C1 As String = My.Settings.strT1C1
+    Dim sT1C2 As String = My.Settings.strT1C2
+    Public sT1C3 As String = My.Settings.strT1C3
+    Public sT1C4 As String = My.Settings.strT1C4
 
     'SafeBox
     'Variables for Diagnosis

@@ -20,9 +20,9 @@ Partial Class frmTiming
         Me.spcCurrent = New System.Windows.Forms.SplitContainer()
         Me.dgvCurrent = New System.Windows.Forms.DataGridView()
         Me.lblClass = New System.Windows.Forms.Label()
-        Me.NpcLabel = New System.Windows.Forms.Label()
+        Me.lblNPC = New System.Windows.Forms.Label()
         Me.lblName = New System.Windows.Forms.Label()
-        Me.BibLabel = New System.Windows.Forms.Label()
+        Me.lblBIB = New System.Windows.Forms.Label()
         Me.lblRunTime = New System.Windows.Forms.Label()
         Me.lblCurrent = New System.Windows.Forms.Label()
         Me.lblFinCategoryFilter = New System.Windows.Forms.Label()
@@ -74,8 +74,8 @@ Partial Class frmTiming
         Me.lblPort2 = New System.Windows.Forms.Label()
         Me.lblUSB = New System.Windows.Forms.Label()
         Me.timTiming = New System.Windows.Forms.Timer(Me.components)
-        Me.SbLabel = New System.Windows.Forms.Label()
-        Me.SbSerialPort = New System.IO.Ports.SerialPort(Me.components)
+        Me.lblSB = New System.Windows.Forms.Label()
+        Me.spSB = New System.IO.Ports.SerialPort(Me.components)
         Me.timBreak = New System.Windows.Forms.Timer(Me.components)
         CType(Me.spcTim, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.spcTim.Panel1.SuspendLayout()
@@ -201,9 +201,9 @@ Partial Class frmTiming
         '
         Me.spcCurrent.Panel2.BackColor = System.Drawing.Color.LightBlue
         Me.spcCurrent.Panel2.Controls.Add(Me.lblClass)
-        Me.spcCurrent.Panel2.Controls.Add(Me.NpcLabel)
+        Me.spcCurrent.Panel2.Controls.Add(Me.lblNPC)
         Me.spcCurrent.Panel2.Controls.Add(Me.lblName)
-        Me.spcCurrent.Panel2.Controls.Add(Me.BibLabel)
+        Me.spcCurrent.Panel2.Controls.Add(Me.lblBIB)
         Me.spcCurrent.Panel2.Controls.Add(Me.lblRunTime)
         Me.spcCurrent.Size = New System.Drawing.Size(592, 113)
         Me.spcCurrent.SplitterDistance = 356
@@ -244,15 +244,15 @@ Partial Class frmTiming
         Me.lblClass.TabIndex = 7
         Me.lblClass.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'NpcLabel
+        'lblNPC
         '
-        Me.NpcLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.NpcLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.NpcLabel.Location = New System.Drawing.Point(3, 32)
-        Me.NpcLabel.Name = "NpcLabel"
-        Me.NpcLabel.Size = New System.Drawing.Size(40, 23)
-        Me.NpcLabel.TabIndex = 6
-        Me.NpcLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblNPC.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblNPC.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblNPC.Location = New System.Drawing.Point(3, 32)
+        Me.lblNPC.Name = "lblNPC"
+        Me.lblNPC.Size = New System.Drawing.Size(40, 23)
+        Me.lblNPC.TabIndex = 6
+        Me.lblNPC.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lblName
         '
@@ -266,16 +266,16 @@ Partial Class frmTiming
         Me.lblName.TabIndex = 5
         Me.lblName.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'BibLabel
+        'lblBIB
         '
-        Me.BibLabel.AccessibleRole = System.Windows.Forms.AccessibleRole.TitleBar
-        Me.BibLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.BibLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BibLabel.Location = New System.Drawing.Point(3, 5)
-        Me.BibLabel.Name = "BibLabel"
-        Me.BibLabel.Size = New System.Drawing.Size(40, 23)
-        Me.BibLabel.TabIndex = 4
-        Me.BibLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblBIB.AccessibleRole = System.Windows.Forms.AccessibleRole.TitleBar
+        Me.lblBIB.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblBIB.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblBIB.Location = New System.Drawing.Point(3, 5)
+        Me.lblBIB.Name = "lblBIB"
+        Me.lblBIB.Size = New System.Drawing.Size(40, 23)
+        Me.lblBIB.TabIndex = 4
+        Me.lblBIB.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lblRunTime
         '
@@ -707,19 +707,19 @@ Partial Class frmTiming
         Me.lblUSB.Text = "USB"
         Me.lblUSB.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'SbLabel
+        'lblSB
         '
-        Me.SbLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SbLabel.BackColor = System.Drawing.Color.IndianRed
-        Me.SbLabel.Font = New System.Drawing.Font("Arial Narrow", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SbLabel.ImageKey = "(Keine)"
-        Me.SbLabel.ImageList = Me.ilstTiming
-        Me.SbLabel.Location = New System.Drawing.Point(466, 30)
-        Me.SbLabel.Name = "SbLabel"
-        Me.SbLabel.Size = New System.Drawing.Size(75, 24)
-        Me.SbLabel.TabIndex = 8
-        Me.SbLabel.Text = "SB"
-        Me.SbLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblSB.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lblSB.BackColor = System.Drawing.Color.IndianRed
+        Me.lblSB.Font = New System.Drawing.Font("Arial Narrow", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSB.ImageKey = "(Keine)"
+        Me.lblSB.ImageList = Me.ilstTiming
+        Me.lblSB.Location = New System.Drawing.Point(466, 30)
+        Me.lblSB.Name = "lblSB"
+        Me.lblSB.Size = New System.Drawing.Size(75, 24)
+        Me.lblSB.TabIndex = 8
+        Me.lblSB.Text = "SB"
+        Me.lblSB.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'timBreak
         '
@@ -731,7 +731,7 @@ Partial Class frmTiming
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(784, 461)
-        Me.Controls.Add(Me.SbLabel)
+        Me.Controls.Add(Me.lblSB)
         Me.Controls.Add(Me.lblUSB)
         Me.Controls.Add(Me.lblPort2)
         Me.Controls.Add(Me.lblPort1)

@@ -175,7 +175,7 @@ Public Class TimingTests
         Raise(timing, "lblUSB_DoubleClick", timing.lblUSB, EventArgs.Empty)
 
         File.AppendAllText(device, "n0002" & vbCrLf)
-        Pump(Function() timing.BibLabel.Text = "2")
+        Pump(Function() timing.lblBIB.Text = "2")
         File.AppendAllText(device, " 0001 C0  10:00:00.0000 00" & vbCrLf & " 0001 RT  00:01:02.3400 00" & vbCrLf & " 0009 RT  00:01:00.0000 00" & vbCrLf)
         Pump(Function() MainForm().lblStatusInfo.Text.Contains("BIB 9"))
 
@@ -233,7 +233,7 @@ Public Class TimingTests
 
         ' A double-click on the row header picks the competitor too.
         Raise(timing, "dgvStartlist_CellDoubleClick", timing.dgvStartlist, New DataGridViewCellEventArgs(-1, 0))
-        Assert.Equal("1", timing.BibLabel.Text)
+        Assert.Equal("1", timing.lblBIB.Text)
 
         ' Three lines in one read all start their competitor. With no scoreboard port open, the
         ' run time goes on from the first run's time (m.ss).
@@ -242,7 +242,7 @@ Public Class TimingTests
         Assert.Equal("1.10", RunTime(timing))
         Line(timing, " 0001 RT  00:01:02.3400 00" & vbCr)
         Raise(timing, "timBreak_Tick", timing.timBreak, EventArgs.Empty)
-        Assert.Equal({"2", "1.20"}, {timing.BibLabel.Text, RunTime(timing)})
+        Assert.Equal({"2", "1.20"}, {timing.lblBIB.Text, RunTime(timing)})
         Line(timing, " 0002 RT  00:01:03.0000 00" & vbCr & "n0003" & vbCr)
         Assert.Equal("1.30", RunTime(timing))
 
