@@ -24,7 +24,7 @@ Public Class frmEntryList
 
         If chkDesign.Checked = False Then
             LabelEngine.ExportOptions.Clear()
-            LabelEngine.Core.LlSetOptionString(CType(46, combit.ListLabel22.LlOptionString), Application.StartupPath & "\PRINT\EntryList.ll")
+            LabelEngine.Core.LlSetOptionString(combit.ListLabel22.LlOptionString.PreviewFile, Application.StartupPath & "\PRINT\EntryList.ll")
             llpcPrintEntryList.FileName = ""
             LabelEngine.Print(combit.ListLabel22.LlProject.List, Application.StartupPath & "\PRINT\EntryList.lst", False, CType(513, combit.ListLabel22.LlPrintMode))
             llpcPrintEntryList.FileName = Application.StartupPath & "\PRINT\EntryList.ll"

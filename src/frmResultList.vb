@@ -262,7 +262,7 @@ Public Class frmResultList
             LabelEngine.ExportOptions.Clear()
             ' The .ll path set here must be the same one the preview control gets after Print
             ' returns, or the preview shows a different file.
-            LabelEngine.Core.LlSetOptionString(CType(46, combit.ListLabel22.LlOptionString), Application.StartupPath & "\PRINT\ResultList-1Run.ll")
+            LabelEngine.Core.LlSetOptionString(combit.ListLabel22.LlOptionString.PreviewFile, Application.StartupPath & "\PRINT\ResultList-1Run.ll")
             ' The preview is detached before printing and reattached afterwards, so it shows the
             ' output of this run instead of the previous one.
             llpcPrintResultList.FileName = ""
@@ -298,7 +298,7 @@ Public Class frmResultList
 
         If chkDesign.Checked = False Then
             LabelEngine.ExportOptions.Clear()
-            LabelEngine.Core.LlSetOptionString(CType(46, combit.ListLabel22.LlOptionString), Application.StartupPath & "\PRINT\ResultList-2Run.ll")
+            LabelEngine.Core.LlSetOptionString(combit.ListLabel22.LlOptionString.PreviewFile, Application.StartupPath & "\PRINT\ResultList-2Run.ll")
             llpcPrintResultList.FileName = ""
 
             LabelEngine.Print(combit.ListLabel22.LlProject.List, Application.StartupPath & "\PRINT\ResultList-2Run.lst", False, CType(513, combit.ListLabel22.LlPrintMode))
@@ -320,7 +320,7 @@ Public Class frmResultList
 
         If chkDesign.Checked = False Then
             LabelEngine.ExportOptions.Clear()
-            LabelEngine.Core.LlSetOptionString(CType(46, combit.ListLabel22.LlOptionString), Application.StartupPath & "\PRINT\ResultList-3Run.ll")
+            LabelEngine.Core.LlSetOptionString(combit.ListLabel22.LlOptionString.PreviewFile, Application.StartupPath & "\PRINT\ResultList-3Run.ll")
             llpcPrintResultList.FileName = ""
 
             LabelEngine.Print(combit.ListLabel22.LlProject.List, Application.StartupPath & "\PRINT\ResultList-3Run.lst", False, CType(513, combit.ListLabel22.LlPrintMode))
@@ -346,7 +346,7 @@ Public Class frmResultList
 
             If chkDesign.Checked = False Then
                 LabelEngine.ExportOptions.Clear()
-                LabelEngine.Core.LlSetOptionString(CType(46, combit.ListLabel22.LlOptionString), Application.StartupPath & "\PRINT\ResultList-Off2.ll")
+                LabelEngine.Core.LlSetOptionString(combit.ListLabel22.LlOptionString.PreviewFile, Application.StartupPath & "\PRINT\ResultList-Off2.ll")
                 llpcPrintResultList.FileName = ""
 
                 LabelEngine.Print(combit.ListLabel22.LlProject.List, Application.StartupPath & "\PRINT\ResultList-Off2.lst", False, CType(513, combit.ListLabel22.LlPrintMode))
@@ -367,7 +367,7 @@ Public Class frmResultList
 
             If chkDesign.Checked = False Then
                 LabelEngine.ExportOptions.Clear()
-                LabelEngine.Core.LlSetOptionString(CType(46, combit.ListLabel22.LlOptionString), Application.StartupPath & "\PRINT\ResultList-Off1.ll")
+                LabelEngine.Core.LlSetOptionString(combit.ListLabel22.LlOptionString.PreviewFile, Application.StartupPath & "\PRINT\ResultList-Off1.ll")
                 llpcPrintResultList.FileName = ""
 
                 LabelEngine.Print(combit.ListLabel22.LlProject.List, Application.StartupPath & "\PRINT\ResultList-Off1.lst", False, CType(513, combit.ListLabel22.LlPrintMode))
@@ -437,7 +437,7 @@ Public Class frmResultList
 
             If chkDesign.Checked = False Then
                 LabelEngine.ExportOptions.Clear()
-                LabelEngine.Core.LlSetOptionString(CType(46, combit.ListLabel22.LlOptionString), Application.StartupPath & "\PRINT\PenaltyCalculation.ll")
+                LabelEngine.Core.LlSetOptionString(combit.ListLabel22.LlOptionString.PreviewFile, Application.StartupPath & "\PRINT\PenaltyCalculation.ll")
                 llpcPrintResultList.FileName = ""
                 LabelEngine.Print(combit.ListLabel22.LlProject.List, Application.StartupPath & "\PRINT\PenaltyCalculation.lst",
                     False, CType(513, combit.ListLabel22.LlPrintMode))
@@ -464,7 +464,7 @@ Public Class frmResultList
 
         If chkDesign.Checked = False Then
             LabelEngine.ExportOptions.Clear()
-            LabelEngine.Core.LlSetOptionString(CType(46, combit.ListLabel22.LlOptionString), Application.StartupPath & "\PRINT\ResultList-RealTime1.ll")
+            LabelEngine.Core.LlSetOptionString(combit.ListLabel22.LlOptionString.PreviewFile, Application.StartupPath & "\PRINT\ResultList-RealTime1.ll")
             llpcPrintResultList.FileName = ""
 
             LabelEngine.Print(combit.ListLabel22.LlProject.List, Application.StartupPath & "\PRINT\ResultList-RealTime1.lst", False, CType(513, combit.ListLabel22.LlPrintMode))
@@ -487,7 +487,7 @@ Public Class frmResultList
 
         If chkDesign.Checked = False Then
             LabelEngine.ExportOptions.Clear()
-            LabelEngine.Core.LlSetOptionString(CType(46, combit.ListLabel22.LlOptionString), Application.StartupPath & "\PRINT\ResultList-RealTime2.ll")
+            LabelEngine.Core.LlSetOptionString(combit.ListLabel22.LlOptionString.PreviewFile, Application.StartupPath & "\PRINT\ResultList-RealTime2.ll")
             llpcPrintResultList.FileName = ""
 
             LabelEngine.Print(combit.ListLabel22.LlProject.List, Application.StartupPath & "\PRINT\ResultList-RealTime2.lst", False, CType(513, combit.ListLabel22.LlPrintMode))

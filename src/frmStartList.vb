@@ -31,7 +31,7 @@ Public Class frmStartList
 
         If chkDesign.Checked = False Then
             LabelEngine.ExportOptions.Clear()
-            LabelEngine.Core.LlSetOptionString(CType(46, combit.ListLabel22.LlOptionString), Application.StartupPath & "\PRINT\StartList.ll")
+            LabelEngine.Core.LlSetOptionString(combit.ListLabel22.LlOptionString.PreviewFile, Application.StartupPath & "\PRINT\StartList.ll")
             llpcPrintStartList.FileName = ""
             LabelEngine.Print(combit.ListLabel22.LlProject.List, Application.StartupPath & "\PRINT\StartList.lst", False, CType(513, combit.ListLabel22.LlPrintMode))
             llpcPrintStartList.FileName = Application.StartupPath & "\PRINT\StartList.ll"

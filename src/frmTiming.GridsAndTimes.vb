@@ -219,7 +219,7 @@ Partial Public Class frmTiming
     Private Sub dgvFinished_CellLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvFinished.CellLeave
         ' CurrentCell is used here, not e.ColumnIndex. The txtStatusR column is never processed as
         ' a time.
-        If CStr(dgvFinished.CurrentCell.OwningColumn.Name) = "txtStatusR" Then
+        If dgvFinished.CurrentCell.OwningColumn.Name = "txtStatusR" Then
             Exit Sub
         End If
 

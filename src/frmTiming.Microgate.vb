@@ -147,7 +147,7 @@ Partial Public Class frmTiming
                                 End If
 
                                 If _category <> row(0)("txtCat") Then
-                                    _category = CType(row(0)("txtCat"), String)
+                                    _category = row(0)("txtCat")
                                     cboFinCategoryFilter.SelectedValue = _category & row(0)("txtSex")
                                 End If
                                 row(0).EndEdit()

@@ -6,20 +6,20 @@ Partial Public Class frmTiming
     '------------------------------------------------------------------------ 
 
     ''' <summary>
-    ''' Reads at most 16 bytes per call, so ReadBuffer1 must hold at least 16 bytes. A line may
-    ''' arrive split over several callbacks.
+    ''' Reads at most ReadBufferSize1 bytes per call, so a line may arrive split over several
+    ''' callbacks.
     ''' </summary>
     Private Sub BeginReadFromStream1()
 
         'Starts endless loop to continuously look for incoming data
-        spPort1.BaseStream.BeginRead(ReadBuffer1, 0, 16, _
+        spPort1.BaseStream.BeginRead(ReadBuffer1, 0, ReadBufferSize1, _
                         New AsyncCallback(AddressOf ReadCallback1), Nothing)
 
     End Sub
     Private Sub BeginReadFromStream2()
 
         'Starts endless loop to continuously look for incoming data
-        spPort2.BaseStream.BeginRead(ReadBuffer2, 0, 16, _
+        spPort2.BaseStream.BeginRead(ReadBuffer2, 0, ReadBufferSize2, _
                          New AsyncCallback(AddressOf ReadCallback2), Nothing)
     End Sub
     '------------------------------------------------------------------------ 
@@ -110,7 +110,7 @@ Partial Public Class frmTiming
         '        store in sReadBuffer -> test for start of another message->
         'end select
 
-        iStart = InStr(sReadBuffer1, Chr(13))
+        iStart = InStr(sReadBuffer1, vbCr)
 
         'Look for more message data
         While iStart > 0
@@ -152,7 +152,7 @@ Partial Public Class frmTiming
 
             'Save extra data
             sReadBuffer1 = Strings.Right(sReadBuffer1, Len(sReadBuffer1) - iStart)
-            iStart = InStr(sReadBuffer1, Chr(13))
+            iStart = InStr(sReadBuffer1, vbCr)
         End While
 
     End Sub
@@ -177,7 +177,7 @@ Partial Public Class frmTiming
         '        store in sReadBuffer -> test for start of another message->
         'end select
 
-        iStart = InStr(sReadBuffer2, Chr(13))
+        iStart = InStr(sReadBuffer2, vbCr)
 
         'Look for more message data
         While iStart > 0
@@ -217,7 +217,7 @@ Partial Public Class frmTiming
 
             'Save extra data
             sReadBuffer2 = Strings.Right(sReadBuffer2, Len(sReadBuffer2) - iStart)
-            iStart = InStr(sReadBuffer2, Chr(13))
+            iStart = InStr(sReadBuffer2, vbCr)
         End While
 
     End Sub
