@@ -1166,8 +1166,9 @@ Public Class frmCalculation
                         Next i
 
                         ' Rows past the first five are blanked only after both sums are taken, so
-                        ' the grid and the XML show just the five counted rows.
-                        For i As Integer = 5 To dvCalc.Count - 1
+                        ' the grid and the XML show just the five counted rows. A blanked row moves
+                        ' behind its equal points, so the loop runs from the end.
+                        For i As Integer = dvCalc.Count - 1 To 5 Step -1
                             dvCalc(i).Item("PointBest5") = DBNull.Value
                             dvCalc(i).Item("PointRace") = DBNull.Value
                         Next i

@@ -227,7 +227,8 @@ Public Class DataTests
         Dim calc As frmCalculation = Open(Of frmCalculation)(frmMain.enumWindows.Calculation)
         calc.tbcCalculation.SelectedTab = calc.tbcCalculation.TabPages.Cast(Of TabPage).First(Function(p) p.Contains(calc.btnPenaltyCalculation))
         calc.txtPenaltyMax.Text = "200"
-        calc.txtPointsMax.Text = "999"
+        ' Capped at 60, the finishers ranked 6 to 10 have equal points.
+        calc.txtPointsMax.Text = "60"
 
         calc.btnPenaltyCalculation.PerformClick()
 
