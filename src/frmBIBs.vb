@@ -601,8 +601,9 @@ Public Class frmBIBs
                 MessageBox.Show("Incorrect ID", "SpoResFIS", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtCompID.Select()
             Else
-                ' Typing a numeric ID selects the matching competitor in the name list.
-                cboName.SelectedValue = txtCompID.Text
+                ' Typing a numeric ID selects the matching competitor in the name list. Mono's combo
+                ' compares the value with Equals, so it goes as a Long, the CompID's type in the race file.
+                cboName.SelectedValue = CLng(txtCompID.Text)
             End If
         End If
     End Sub

@@ -97,6 +97,24 @@ Public Class RaceFileTests
     End Sub
 
     <Fact>
+    Public Sub ManualEntryGivesTheBibToTheIdTyped()
+        CreateRace()
+        For Each name As String In {"ALPHA", "BRAVO", "CHARLIE"}
+            AddCompetitor(0, name, "W", "LW2", "2ST", 0.9)
+        Next
+        Execute("UPDATE tabCom SET numBIB = NULL, numR1N = NULL")
+        Dim bibs As frmBIBs = Open(Of frmBIBs)(frmMain.enumWindows.BIBs)
+        bibs.txtBIB.Text = "21"
+        bibs.txtCompID.Text = Sql("SELECT CompID FROM tabCom WHERE txtLstName = 'CHARLIE'").Rows(0)(0)
+        Raise(bibs, "txtCompID_Leave", bibs.txtCompID, EventArgs.Empty)
+
+        bibs.btnOK.PerformClick()
+        CloseScreen()
+
+        Assert.Equal("CHARLIE", Competitor(21)("txtLstName"))
+    End Sub
+
+    <Fact>
     Public Sub ManualEntryAfterADrawGivesTheBibToANameStillWithout()
         CreateRace()
         AddCompetitor(0, "ZULU", "W", "LW2", "2ST", 0.9, 10)
