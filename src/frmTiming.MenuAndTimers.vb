@@ -328,6 +328,10 @@ Partial Public Class frmTiming
     Private Sub frmTiming_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         'USB Timy schliessen
         timyUsb.Stop()
+        ' The ports are released too, so their read loops end and the next screen opens them again.
+        spPort1.Close()
+        spPort2.Close()
+        spSB.Close()
         SaveTiming()
     End Sub
 
